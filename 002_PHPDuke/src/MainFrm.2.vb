@@ -1,0 +1,238 @@
+Imports System.Windows.Forms
+Imports System.IO
+Imports System.Drawing.Printing
+Imports System.Runtime.Serialization.Formatters.Binary
+Imports Finisar.SQLite
+Imports System.ComponentModel
+Imports System.Net.FtpWebRequest
+
+
+Partial Friend Class MainFrm
+    Inherits System.Windows.Forms.Form
+ 
+#Region "Declarations"
+#Region "Components"
+    Friend WithEvents pnlMainContainer As System.Windows.Forms.Panel
+    Friend WithEvents UploadThisFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctxTree As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents NewPHPFileToolstripMenuitem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewHTMLFileToostripMenuitem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewCSSFileToostripMenuitem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenThisFileToostripMenuitem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RunFromRemoteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenProjectFolderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReloadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnlSnippets As System.Windows.Forms.Panel
+    Friend WithEvents lstSnippets As System.Windows.Forms.ListBox
+    Friend WithEvents lblSnippets As System.Windows.Forms.Label
+    Friend WithEvents ctxSnippets As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents AddNewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditSnippetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteSnippetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnlMain As System.Windows.Forms.Panel
+    Friend WithEvents txtMethods As System.Windows.Forms.TextBox
+    Friend WithEvents tabCRight As System.Windows.Forms.TabControl
+    Friend WithEvents tabCLeft As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents HtmlToolbar1 As HTMLToolbar
+    Friend WithEvents mnuMain As System.Windows.Forms.MenuStrip
+    Friend WithEvents tlstpMain As System.Windows.Forms.ToolStrip
+    Private WithEvents scn As sciHighlighter
+    Private WithEvents tp As TabPage
+#End Region
+#End Region
+
+#Region "Subs and Functions"
+    Friend Sub ResetStyles()
+        Dim s As TabPage
+        For Each s In tabCRight.TabPages
+            ' Every tab's Controls(0) must be a sciHighlighter or this cast throws.
+            DirectCast(s.Controls(0), sciHighlighter).Styles.Default.BackColor = My.Settings.Backcolor
+            DirectCast(s.Controls(0), sciHighlighter).Styles.Default.Font = My.Settings.Font
+            If My.Settings.Linenumbers Then
+                ' A width of 30 shows the line number margin, and 0 hides it.
+                DirectCast(s.Controls(0), sciHighlighter).Margins.Margin0.Width = 30
+            Else
+                DirectCast(s.Controls(0), sciHighlighter).Margins.Margin0.Width = 0
+            End If
+        Next
+        Dockabletoolbar1.Visible = My.Settings.ShowProject
+        Splitter1.Visible = My.Settings.ShowProject
+        Splitter1.BringToFront()
+        Dockabletoolbar2.Visible = My.Settings.ShowFTP
+        Splitter2.Visible = My.Settings.ShowFTP
+        Splitter2.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' Read saved templates for code snippets
+    ''' </summary>
+    Public Sub ReadTemplates()
+        lstSnippets.Items.Clear()
+        ' The shared command is used here before Form2_Load starts the worker, so the two reads do
+        ' not overlap.
+        comFun.ConnectionOpen()
+        ' Only snippets marked LANGUAGE='ANY' are listed, sorted by name.
+        comFun.SQCMD.CommandText = "SELECT NAME FROM TEMPLATES WHERE LANGUAGE='ANY' ORDER BY NAME"
+        comFun.SQCMD.Connection = comFun.SQCN
+        Dim dr As SQLiteDataReader = comFun.SQCMD.ExecuteReader()
+        Do While dr.Read
+            lstSnippets.Items.Add(dr.Item(0))
+        Loop
+        dr.Close()
+        dr.Dispose()
+        comFun.SQCN.Close()
+    End Sub
+    ''' <summary>
+    ''' Loads some built-in functions and XMLschema stuff for autocomplete
+    ''' </summary>
+    Private Sub ReadBuiltInFuncs()
+        Try
+            Dim Loc As String
+            Dim SQR As SQLiteDataReader
+            ' Uses a new command object rather than reusing the one ReadTemplates configured.
+            comFun.SQCMD = New SQLiteCommand()
+            comFun.ConnectionOpen()
+            Loc = "SELECT NAME,SYNTAX,DESCRIPTION FROM INBUILTFUNCTIONS WHERE LANGUAGE IN ('PHP','HTML') ORDER BY NAME"
+            comFun.SQCMD.CommandText = Loc
+            comFun.SQCMD.Connection = comFun.SQCN
+            SQR = comFun.SQCMD.ExecuteReader
+            Do While SQR.Read
+                Dim Temp As New Completeitem
+                Temp.Funcname = SQR.Item(0).ToString.Trim
+                If Temp.Funcname.StartsWith("<") Then
+                    ' Names starting with "<" have every "LBR" removed before being stored.
+                    Temp.Funcname = Temp.Funcname.Replace("LBR", "")
+                End If
+                Temp.Usage = SQR.Item(1).ToString.Trim
+                Temp.Description = SQR.Item(2).ToString.Trim
+                ' Both lists are keyed by the lowercased name. A repeated name that either Add
+                ' rejects stops the loop.
+                comFun.FuncDetails.Add(Temp, Temp.Funcname.ToLower)
+                comFun.FuncList.Add(Temp.Funcname.ToLower, Temp.Funcname)
+            Loop
+            comFun.SQCN.Close()
+            SQR.Close()
+            SQR.Dispose()
+        Catch ex As Exception
+            comFun.DE(ex)
+        End Try
+    End Sub
+    Private WithEvents bw As System.ComponentModel.BackgroundWorker
+    ''' <summary>
+    ''' Checks for unsaved files before closing the form
+    ''' </summary>
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+        ' Asks about every modified tab before closing; a Cancel in the dialog keeps the form
+        ' open.
+        Try
+            If tabCRight.TabPages.Count > 0 Then
+                ' Starts with one empty slot. The first modified tab fills slot 0 and later ones
+                ' grow the array, so {""} afterwards means nothing was modified.
+                Dim tmpsaves As String() = {""}
+                Dim tmpsaver As MultiSaver
+                For Each s As TabPage In tabCRight.TabPages
+                    ' Each editor tab is expected to hold its sciHighlighter as Controls(0).
+                    If DirectCast(s.Controls(0), sciHighlighter).Modified Then
+                        If tmpsaves(0) <> "" Then
+                            ReDim Preserve tmpsaves(tmpsaves.GetUpperBound(0) + 1)
+                        End If
+                        ' A tab with no Tag is listed by its tab text. Otherwise the Tag's path is
+                        ' listed.
+                        If s.Tag Is Nothing Then
+                            tmpsaves(tmpsaves.GetUpperBound(0)) = s.Text
+                        Else
+                            tmpsaves(tmpsaves.GetUpperBound(0)) = CStr(s.Tag)
+                        End If
+                    End If
+                Next
+                tmpsaver = New MultiSaver
+                ' With no modified tabs, the tabs are cleared without showing the dialog and
+                ' without running the shutdown steps below.
+                If tmpsaves.Length = 1 And tmpsaves(0) = "" Then
+                    tabCRight.TabPages.Clear()
+                    Exit Sub
+                End If
+                For counterr As Integer = 0 To tmpsaves.GetUpperBound(0)
+                    tmpsaver.lstSavefiles.Items.Add(tmpsaves(counterr))
+                Next
+                Dim dr As DialogResult = tmpsaver.ShowDialog()
+                If dr = DialogResult.Cancel Then
+                    e.Cancel = True
+                    Exit Sub
+                ElseIf dr = DialogResult.Yes Then
+                    For counterr As Integer = 0 To tmpsaver.Savefiles.GetUpperBound(0)
+                        For counterp As Integer = 0 To tabCRight.TabPages.Count - 1
+                            ' Tabs are matched first by Tag (path) and then by tab text, the same
+                            ' way they were listed above.
+                            If tabCRight.TabPages(counterp).Tag = tmpsaver.Savefiles(counterr) Then
+                                tabCRight.SelectedTab = tabCRight.TabPages(counterp)
+                                SaveFile(False)
+                                Exit For
+                            ElseIf tabCRight.TabPages(counterp).Text = tmpsaver.Savefiles(counterr) Then
+                                tabCRight.SelectedTab = tabCRight.TabPages(counterp)
+                                ' SaveFile(True) is used only for tabs matched by text. OK moves
+                                ' on to the next chosen file, and Cancel leaves this handler.
+                                Dim drr As DialogResult = SaveFile(True)
+                                If drr = Windows.Forms.DialogResult.OK Then
+                                    Exit For
+                                ElseIf drr = Windows.Forms.DialogResult.Cancel Then
+                                    Exit Sub
+                                End If
+                            End If
+                        Next
+                    Next
+                End If
+                tabCRight.TabPages.Clear()
+                tabCRight_ControlRemoved(tabCRight, New ControlEventArgs(Nothing))
+                bw.Dispose()
+            End If
+            ' Shutdown steps run in their own Try, so a failure while disposing never stops the
+            ' form from closing.
+            Try
+                FtpLister1.WriteFTPLog()
+                For Each i As Control In Me.Controls
+                    i.Dispose()
+                Next
+                If Not scn Is Nothing Then scn.Dispose()
+                If Not comFun.SQCN Is Nothing Then comFun.SQCN.Dispose()
+                If Not comFun.SQCMD Is Nothing Then comFun.SQCMD.Dispose()
+            Catch ex As Exception
+            End Try
+        Catch ex As System.ComponentModel.Win32Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+#Region "Form Load"
+    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            HtmlToolbar1.LoadTags()
+            ' ReadTemplates must finish before bw starts, because both use comFun.SQCMD and
+            ' comFun.SQCN.
+            ReadTemplates()
+            bw.RunWorkerAsync()
+            INITLOAD = False
+            FtpLister1.LoadAccounts()
+            ' The log file is created only when missing, so an existing log is kept.
+            If Not File.Exists(comFun.LOGFILE_PATH) Then
+                File.Create(comFun.LOGFILE_PATH)
+            End If
+            ' Runs last so the display settings also cover anything set up above.
+            ResetStyles()
+        Catch ex As Exception
+            comFun.DE(ex)
+        End Try
+    End Sub
+#End Region
+
+#Region "BG worker"
+    Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bw.DoWork
+        ReadBuiltInFuncs()
+    End Sub
+#End Region
+
+
+End Class

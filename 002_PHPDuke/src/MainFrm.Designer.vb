@@ -1,0 +1,49 @@
+Partial Class MainFrm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PrintPreviewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PageSetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CopyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PHPToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HTMLToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CSSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FromTemplateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PrintDocument2 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents FTPAccountsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents butRunExternal As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstpDocuments As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstpBrowser As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FtpLister1 As PHPDuke.FTPLister
+    Friend WithEvents Dockabletoolbar2 As PHPDuke.Dockabletoolbar
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents tvwLeft As System.Windows.Forms.TreeView
+    Friend WithEvents Dockabletoolbar1 As PHPDuke.Dockabletoolbar
+    Friend WithEvents pnlDocuments As System.Windows.Forms.Panel
+    Friend WithEvents Splitter1 As System.Windows.Forms.Splitter
+    Friend WithEvents Splitter2 As System.Windows.Forms.Splitter
+    Friend WithEvents pnlBrowser As System.Windows.Forms.Panel
+    Friend WithEvents tlstpWeb As System.Windows.Forms.ToolStrip
+    Friend WithEvents butBrowserback As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents butBrowserfore As System.Windows.Forms.ToolStripButton
+    Friend WithEvents butBrowserRefresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents butBrowserStop As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tabText As System.Windows.Forms.TabControl
+    Friend WithEvents tabWeb As System.Windows.Forms.TabPage
+    Friend WithEvents weboutput As System.Windows.Forms.WebBrowser
+    Friend WithEvents tabText1 As System.Windows.Forms.TabPage
+    Friend WithEvents txtWeb As System.Windows.Forms.TextBox
+    Friend WithEvents txtURL As System.Windows.Forms.ToolStripTextBox
+End Class
