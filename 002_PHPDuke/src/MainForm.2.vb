@@ -1,10 +1,10 @@
 Imports System.IO
 Imports System.Windows.Forms
 
-Partial Friend Class MainForm
+Partial Friend Class MainFrm
     Inherits System.Windows.Forms.Form
 
-    Private Sub CloseAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CloseAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseAllToolStripMenuItem.Click
 
         ' Holds the names of modified tabs. An empty first slot means nothing was collected yet,
         ' so the array grows only once that slot is filled.
@@ -84,17 +84,17 @@ Partial Friend Class MainForm
 
     End Sub
 
-    Private Sub EditToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem.Click
 
     End Sub
 
-    Private Sub PrintPreviewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrintPreviewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintPreviewToolStripMenuItem.Click
         If tabCRight.SelectedTab Is Nothing Then Exit Sub
 
         CType(tabCRight.SelectedTab.Controls(0), sciHighlighter).Printing.PrintPreview()
     End Sub
 
-    Private Sub PageSetupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PageSetupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageSetupToolStripMenuItem.Click
         If tabCRight.SelectedTab Is Nothing Then Exit Sub
 
         Dim ps As New PageSetupDialog()
@@ -110,52 +110,53 @@ Partial Friend Class MainForm
 
     End Sub
 
-    Private Sub tabCRight_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tabCRight_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabCRight.SelectedIndexChanged
         ' SelectedTab is Nothing once the last tab is gone.
         If tabCRight.TabCount = 0 Then Exit Sub
         Me.Text = "PHPDuke - " & Me.tabCRight.SelectedTab.Text
+        scn = CType(tabCRight.SelectedTab.Controls(0), sciHighlighter)
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         AboutBox1.ShowDialog()
     End Sub
 
-    Private Sub FtpLister1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FtpLister1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles FtpLister1.Load
 
     End Sub
 
-    Private Sub FTPAccountsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FTPAccountsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FTPAccountsToolStripMenuItem.Click
         FTPAccounts.Show(Me)
     End Sub
 
-    Private Sub PHPHelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PHPHelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PHPHelpToolStripMenuItem.Click
         ' The help file opens with its associated program, and nothing happens if it is missing.
         If File.Exists(My.Settings.PHPHELP_PATH) Then Process.Start(My.Settings.PHPHELP_PATH.Trim)
     End Sub
 
-    Private Sub HTMLHelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HTMLHelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HTMLHelpToolStripMenuItem.Click
         If File.Exists(My.Settings.HTMLHELP_PATH) Then Process.Start(My.Settings.HTMLHELP_PATH)
     End Sub
 
-    Private Sub Dockabletoolbar1_Maximized()
+    Private Sub Dockabletoolbar1_Maximized() Handles Dockabletoolbar1.Maximized
 
         ' The splitter is shown only while the toolbar is maximized.
         Splitter1.Show()
     End Sub
 
-    Private Sub Dockabletoolbar1_Minimized()
+    Private Sub Dockabletoolbar1_Minimized() Handles Dockabletoolbar1.Minimized
         Splitter1.Hide()
     End Sub
 
-    Private Sub Dockabletoolbar2_Maximized()
+    Private Sub Dockabletoolbar2_Maximized() Handles Dockabletoolbar2.Maximized
         Splitter2.Show()
     End Sub
 
-    Private Sub Dockabletoolbar2_Minimized()
+    Private Sub Dockabletoolbar2_Minimized() Handles Dockabletoolbar2.Minimized
         Splitter2.Hide()
     End Sub
 
-    Private Sub EditToolStripMenuItem_DropDownOpening(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditToolStripMenuItem_DropDownOpening(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem.DropDownOpening
 
         ' With no tabs there is no editor to act on, so every edit command is disabled.
         If tabCRight.TabPages.Count = 0 Then
@@ -205,7 +206,7 @@ Partial Friend Class MainForm
         End If
     End Sub
 
-    Private Sub butRunExternal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub butRunExternal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butRunExternal.Click
 
         Try
             S(Messages.Starting_browser)
@@ -252,7 +253,7 @@ Partial Friend Class MainForm
     ''' Panels switch only when this button becomes checked. The other button is unchecked every
     ''' time, which raises its own CheckedChanged if it was checked.
     ''' </summary>
-    Private Sub tlstpDocuments_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlstpDocuments_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlstpDocuments.CheckedChanged
         If tlstpDocuments.Checked Then
             pnlDocuments.Visible = True
             pnlBrowser.Visible = False
@@ -263,7 +264,7 @@ Partial Friend Class MainForm
     ''' <summary>
     ''' This mirrors the Documents handler. Panels change only on becoming checked.
     ''' </summary>
-    Private Sub tlstpBrowser_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlstpBrowser_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlstpBrowser.CheckedChanged
         If tlstpBrowser.Checked Then
             pnlDocuments.Visible = False
             pnlBrowser.Visible = True
@@ -271,7 +272,7 @@ Partial Friend Class MainForm
         tlstpDocuments.Checked = False
     End Sub
 
-    Private Sub tabText_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tabText_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabText.SelectedIndexChanged
 
         If tabText.SelectedIndex = 0 Then
             tlstpWeb.Enabled = True
@@ -282,7 +283,7 @@ Partial Friend Class MainForm
         End If
     End Sub
 
-    Private Sub weboutput_Navigated(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs)
+    Private Sub weboutput_Navigated(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs) Handles weboutput.Navigated
 
         ' Back and forward availability changes only after a navigation, so it is refreshed here.
         If weboutput.CanGoBack Then butBrowserback.Enabled = True Else butBrowserback.Enabled = False
@@ -297,27 +298,27 @@ Partial Friend Class MainForm
         txtURL.Text = weboutput.Url.Host & weboutput.Url.PathAndQuery
     End Sub
 
-    Private Sub butBrowserback_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub butBrowserback_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butBrowserback.Click
         weboutput.GoBack()
     End Sub
 
-    Private Sub butBrowserfore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub butBrowserfore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butBrowserfore.Click
         weboutput.GoForward()
     End Sub
 
-    Private Sub butBrowserRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub butBrowserRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butBrowserRefresh.Click
         weboutput.Refresh(WebBrowserRefreshOption.Completely)
     End Sub
 
-    Private Sub butBrowserStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub butBrowserStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butBrowserStop.Click
         weboutput.Stop()
     End Sub
 
-    Private Sub weboutput_StatusTextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub weboutput_StatusTextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles weboutput.StatusTextChanged
         tlstpMessages.Text = weboutput.StatusText
     End Sub
 
-    Private Sub txtURL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtURL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtURL.KeyDown
         If e.KeyCode = Keys.Enter Then
             weboutput.Navigate(txtURL.Text)
         End If
@@ -327,7 +328,7 @@ Partial Friend Class MainForm
 
     End Sub
 
-    Private Sub tlstpBrowser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlstpBrowser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlstpBrowser.Click
         ' The same refresh as after navigation, so the buttons are current when the browser view
         ' is shown.
         If weboutput.CanGoBack Then butBrowserback.Enabled = True Else butBrowserback.Enabled = False
@@ -341,19 +342,19 @@ Partial Friend Class MainForm
         tlstpBrowser.Checked = True
     End Sub
 
-    Private Sub tlstpDocuments_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlstpDocuments_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlstpDocuments.Click
         tlstpDocuments.Checked = True
     End Sub
 
-    Private Sub PHPToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PHPToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PHPToolStripMenuItem1.Click
         PHPToolStripMenuItem2_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub HTMLToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HTMLToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HTMLToolStripMenuItem1.Click
         HTMLToolStripMenuItem2_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub UploadThisFileToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UploadThisFileToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UploadThisFileToolStripMenuItem.Click
 
         If tabCRight.SelectedTab Is Nothing Then Exit Sub
 
@@ -373,7 +374,7 @@ Partial Friend Class MainForm
 
     End Sub
 
-    Private Sub ctxTree_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub ctxTree_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ctxTree.Opening
         If tvwLeft.Nodes.Count > 0 Then
             NewPHPFileToolstripMenuitem.Enabled = True
             NewHTMLFileToostripMenuitem.Enabled = True
@@ -404,7 +405,7 @@ Partial Friend Class MainForm
 
     End Sub
 
-    Private Sub NewPHPFileToolstripMenuitem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NewPHPFileToolstripMenuitem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewPHPFileToolstripMenuitem.Click
         PHPToolStripMenuItem_Click(Nothing, Nothing)
 
         ' The new tab is saved at once so it exists on disk before the tree is reloaded.
@@ -422,7 +423,7 @@ Partial Friend Class MainForm
 
     End Sub
 
-    Private Sub NewHTMLFileToostripMenuitem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NewHTMLFileToostripMenuitem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewHTMLFileToostripMenuitem.Click
         HTMLToolStripMenuItem_Click(Nothing, Nothing)
 
         Dim ans As DialogResult = SaveFile(True)
@@ -436,7 +437,7 @@ Partial Friend Class MainForm
 
     End Sub
 
-    Private Sub NewCSSFileToostripMenuitem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NewCSSFileToostripMenuitem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewCSSFileToostripMenuitem.Click
 
         CSSToolStripMenuItem_Click(Nothing, Nothing)
 
@@ -451,33 +452,260 @@ Partial Friend Class MainForm
 
     End Sub
 
-    Private Sub RunFromRemoteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RunFromRemoteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RunFromRemoteToolStripMenuItem.Click
         butRunExternal_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub OpenThisFileToostripMenuitem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenThisFileToostripMenuitem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenThisFileToostripMenuitem.Click
 
         ' This menu item is enabled only when a node is selected, so SelectedNode is set here.
         Dim filetoopen As String = tvwLeft.SelectedNode.Tag
         OpenThisFile(filetoopen)
     End Sub
 
-    Private Sub PreferencesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PreferencesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreferencesToolStripMenuItem.Click, PHPSettingsToolstripMenuitem1.Click
         Dim prefs As New Preferences
 
         prefs.ShowDialog(Me)
     End Sub
 
-    Private Sub OpenProjectFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenProjectFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenProjectFolderToolStripMenuItem.Click
         OpenProjectToolStripMenuItem_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub ReloadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReloadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReloadToolStripMenuItem.Click
         S(Messages.Opening_project)
         ReadProject(My.Settings.PROJECT_LOC, True, Nothing)
 
         ' This assumes ReadProject leaves at least one root node.
         tvwLeft.Nodes(0).Expand()
+    End Sub
+
+    Private Sub PHPToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PHPToolStripMenuItem2.Click
+        NewTab("php")
+    End Sub
+
+    Private Sub HTMLToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HTMLToolStripMenuItem2.Click
+        NewTab("html")
+    End Sub
+
+    Private Sub CSSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CSSToolStripMenuItem.Click, OtherToolStripMenuItem.Click
+        NewTab("css")
+    End Sub
+
+    Private Sub PHPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PHPToolStripMenuItem.Click
+        PHPToolStripMenuItem2_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub HTMLToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HTMLToolStripMenuItem.Click
+        HTMLToolStripMenuItem2_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click, butOpen.Click
+        Dim ofd As New OpenFileDialog
+        ofd.InitialDirectory = My.Settings.OPENFILE_LOC
+        ofd.Filter = "Default (" & My.Settings.DEFAULT_FILTER & ")|" & My.Settings.DEFAULT_FILTER & "|All files (*.*)|*.*"
+        If ofd.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
+        ' The folder is remembered, so the next Open starts there.
+        My.Settings.OPENFILE_LOC = Path.GetDirectoryName(ofd.FileName)
+        My.Settings.Save()
+        OpenThisFile(ofd.FileName)
+    End Sub
+
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click, butSave.Click
+        Try
+            SaveFile(False)
+        Catch ex As Exception
+            comFun.DE(ex)
+        End Try
+    End Sub
+
+    Private Sub SaveasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveasToolStripMenuItem.Click
+        Try
+            SaveFile(True)
+        Catch ex As Exception
+            comFun.DE(ex)
+        End Try
+    End Sub
+
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
+        If tabCRight.SelectedTab Is Nothing Then Exit Sub
+        CloseTabs(New TabPage() {tabCRight.SelectedTab})
+    End Sub
+
+    Private Sub CloseAllButThisToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseAllButThisToolStripMenuItem.Click
+        Dim others As New List(Of TabPage)
+        For Each page As TabPage In tabCRight.TabPages
+            If page IsNot tabCRight.SelectedTab Then others.Add(page)
+        Next
+        CloseTabs(others.ToArray)
+    End Sub
+
+    ''' <summary>
+    ''' When the last tab is gone, the items that need one are disabled and the title is reset.
+    ''' </summary>
+    Private Sub tabCRight_ControlRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs) Handles tabCRight.ControlRemoved
+        If tabCRight.TabCount > 0 Then Exit Sub
+        SetTabItems(False)
+        Me.Text = "PHPDuke"
+        scn = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' The tab's image shows whether its editor holds changes that are not saved.
+    ''' </summary>
+    Private Sub scn_ModifiedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles scn.ModifiedChanged
+        Dim page As TabPage = TryCast(scn.Parent, TabPage)
+        If page IsNot Nothing Then page.ImageIndex = If(scn.Modified, 1, 0)
+    End Sub
+
+    ''' <summary>
+    ''' txtMethods shows how the built-in function at the caret is called and what it does.
+    ''' </summary>
+    Private Sub scn_ShowUsage(ByVal sender As Object, ByVal e As System.EventArgs) Handles scn.TextChanged, scn.KeyUp, scn.MouseUp
+        Dim word As String = scn.WordAtCaret(True).ToLower
+        If word <> "" AndAlso comFun.FuncDetails.Contains(word) Then
+            Dim func As Completeitem = comFun.FuncDetails(word)
+            txtMethods.Text = func.Usage & vbCrLf & func.Description
+        End If
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
+    Private Sub CutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem.Click
+        scn.Cut()
+    End Sub
+
+    Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
+        scn.Copy()
+    End Sub
+
+    Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
+        scn.Paste()
+    End Sub
+
+    Private Sub SelectallToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectallToolStripMenuItem.Click
+        scn.SelectAll()
+    End Sub
+
+    Private Sub UndoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem.Click
+        scn.UndoRedo.Undo()
+    End Sub
+
+    Private Sub RedoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedoToolStripMenuItem.Click
+        scn.UndoRedo.Redo()
+    End Sub
+
+    Private Sub FindToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindToolStripMenuItem.Click, butFind.Click
+        scn.FindReplace.ShowFind()
+    End Sub
+
+    Private Sub ReplaceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReplaceToolStripMenuItem.Click
+        scn.FindReplace.ShowReplace()
+    End Sub
+
+    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
+        If tabCRight.SelectedTab Is Nothing Then Exit Sub
+        Try
+            CType(tabCRight.SelectedTab.Controls(0), sciHighlighter).Printing.Print()
+        Catch ex As Exception
+            comFun.DE(ex)
+        End Try
+    End Sub
+
+    Private Sub OpenProjectToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenProjectToolStripMenuItem.Click
+        Dim fbd As New FolderBrowserDialog
+        fbd.SelectedPath = My.Settings.PROJECT_LOC
+        If fbd.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
+        S(Messages.Opening_project)
+        My.Settings.PROJECT_LOC = fbd.SelectedPath
+        My.Settings.Save()
+        ReadProject(My.Settings.PROJECT_LOC, True, Nothing)
+        tvwLeft.Nodes(0).Expand()
+        S(Messages.Ready)
+    End Sub
+
+    Private Sub CloseProjectToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseProjectToolStripMenuItem.Click
+        tvwLeft.Nodes.Clear()
+        My.Settings.PROJECT_LOC = ""
+        My.Settings.Save()
+    End Sub
+
+    ''' <summary>
+    ''' Enter on a file's node opens the file, as Open this file does.
+    ''' </summary>
+    Private Sub tvwLeft_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tvwLeft.KeyDown
+        If e.KeyCode = Keys.Enter AndAlso tvwLeft.SelectedNode IsNot Nothing AndAlso File.Exists(tvwLeft.SelectedNode.Tag) Then
+            OpenThisFileToostripMenuitem_Click(Nothing, Nothing)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The saved file of the selected tab; for a tab that was never saved the user is told so,
+    ''' and Nothing is returned.
+    ''' </summary>
+    Private Function SavedFile() As String
+        If tabCRight.SelectedTab Is Nothing Then Return Nothing
+        Dim filename As String = tabCRight.SelectedTab.Tag
+        If String.IsNullOrEmpty(filename) Then MsgBox("This file is not saved. Save it to the server path", MsgBoxStyle.Exclamation)
+        Return filename
+    End Function
+
+    ''' <summary>
+    ''' Brings the browser panel forward and opens an address in it.
+    ''' </summary>
+    Private Sub ShowInBrowser(ByVal address As String)
+        S(Messages.Starting_browser)
+        tlstpBrowser.Checked = True
+        pnlBrowser.Refresh()
+        weboutput.Navigate(address)
+        S(Messages.Ready)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the saved file with the PHP executable of the settings, and shows what it prints in
+    ''' the browser panel and as text in Parsed text.
+    ''' </summary>
+    Private Sub RunAsIsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RunAsIsToolStripMenuItem.Click, butRun.Click
+        Dim filetorun As String = SavedFile()
+        If String.IsNullOrEmpty(filetorun) Then Exit Sub
+        If Not File.Exists(My.Settings.PHPEXE_PATH) Then
+            MsgBox("Set the path of the PHP executable in the preferences", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        Try
+            S(Messages.Running_PHP)
+            Dim psi As New ProcessStartInfo(My.Settings.PHPEXE_PATH, """" & filetorun & """")
+            psi.UseShellExecute = False
+            psi.RedirectStandardOutput = True
+            psi.CreateNoWindow = True
+            psi.WorkingDirectory = Path.GetDirectoryName(filetorun)
+            Dim output As String
+            Using php As Process = Process.Start(psi)
+                output = php.StandardOutput.ReadToEnd()
+                php.WaitForExit()
+            End Using
+            txtWeb.Lines = output.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
+            tlstpBrowser.Checked = True
+            weboutput.DocumentText = output
+            S(Messages.Ready)
+        Catch ex As Exception
+            comFun.DE(ex)
+        End Try
+    End Sub
+
+    Private Sub RunFromHttpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RunFromHttpToolStripMenuItem.Click, butRunServer.Click
+        Dim filetorun As String = SavedFile()
+        If String.IsNullOrEmpty(filetorun) Then Exit Sub
+        ShowInBrowser(My.Settings.LOCAL_HOST & "/" & Path.GetFileName(filetorun))
+    End Sub
+
+    Private Sub butRunbrowser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butRunbrowser.Click
+        Dim filetorun As String = SavedFile()
+        If String.IsNullOrEmpty(filetorun) Then Exit Sub
+        ShowInBrowser(filetorun)
     End Sub
 
 End Class

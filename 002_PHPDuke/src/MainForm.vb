@@ -5,7 +5,7 @@ Imports System.ComponentModel
 Imports System.Drawing.Design
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Friend Class MainForm
+Partial Friend Class MainFrm
     Inherits System.Windows.Forms.Form
 
     'Required by the Windows Form Designer
@@ -136,6 +136,10 @@ Partial Friend Class MainForm
 
     Private TabNos As Integer = 0
     Private INITLOAD As Boolean = True
+    ''' <summary>
+    ''' The page settings that Page setup edits and every editor prints with.
+    ''' </summary>
+    Private printsettings As New System.Drawing.Printing.PageSettings
     ''' <summary>
     ''' Initialized as a field, so it exists before InitializeComponent runs. Its DoWork handler
     ''' runs on a thread-pool thread and must not touch any control. ProgressChanged and

@@ -12,16 +12,6 @@ Partial Friend Class MainFrm
  
 #Region "Declarations"
 #Region "Components"
-    Friend WithEvents pnlMainContainer As System.Windows.Forms.Panel
-    Friend WithEvents UploadThisFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ctxTree As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents NewPHPFileToolstripMenuitem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents NewHTMLFileToostripMenuitem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents NewCSSFileToostripMenuitem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents OpenThisFileToostripMenuitem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RunFromRemoteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents OpenProjectFolderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ReloadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents pnlSnippets As System.Windows.Forms.Panel
     Friend WithEvents lstSnippets As System.Windows.Forms.ListBox
     Friend WithEvents lblSnippets As System.Windows.Forms.Label
@@ -30,16 +20,10 @@ Partial Friend Class MainFrm
     Friend WithEvents EditSnippetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DeleteSnippetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents pnlMain As System.Windows.Forms.Panel
-    Friend WithEvents txtMethods As System.Windows.Forms.TextBox
-    Friend WithEvents tabCRight As System.Windows.Forms.TabControl
     Friend WithEvents tabCLeft As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
     Friend WithEvents HtmlToolbar1 As HTMLToolbar
-    Friend WithEvents mnuMain As System.Windows.Forms.MenuStrip
-    Friend WithEvents tlstpMain As System.Windows.Forms.ToolStrip
-    Private WithEvents scn As sciHighlighter
-    Private WithEvents tp As TabPage
 #End Region
 #End Region
 
@@ -119,11 +103,10 @@ Partial Friend Class MainFrm
             comFun.DE(ex)
         End Try
     End Sub
-    Private WithEvents bw As System.ComponentModel.BackgroundWorker
     ''' <summary>
     ''' Checks for unsaved files before closing the form
     ''' </summary>
-    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Asks about every modified tab before closing; a Cancel in the dialog keeps the form
         ' open.
         Try
@@ -148,10 +131,11 @@ Partial Friend Class MainFrm
                     End If
                 Next
                 tmpsaver = New MultiSaver
-                ' With no modified tabs, the tabs are cleared without showing the dialog and
-                ' without running the shutdown steps below.
+                ' With no modified tabs, the tabs are cleared without showing the dialog, and of
+                ' the shutdown steps below only the FTP log is written.
                 If tmpsaves.Length = 1 And tmpsaves(0) = "" Then
                     tabCRight.TabPages.Clear()
+                    FtpLister1.WriteFTPLog()
                     Exit Sub
                 End If
                 For counterr As Integer = 0 To tmpsaves.GetUpperBound(0)
@@ -173,11 +157,12 @@ Partial Friend Class MainFrm
                             ElseIf tabCRight.TabPages(counterp).Text = tmpsaver.Savefiles(counterr) Then
                                 tabCRight.SelectedTab = tabCRight.TabPages(counterp)
                                 ' SaveFile(True) is used only for tabs matched by text. OK moves
-                                ' on to the next chosen file, and Cancel leaves this handler.
+                                ' on to the next chosen file, and Cancel keeps the form open.
                                 Dim drr As DialogResult = SaveFile(True)
                                 If drr = Windows.Forms.DialogResult.OK Then
                                     Exit For
                                 ElseIf drr = Windows.Forms.DialogResult.Cancel Then
+                                    e.Cancel = True
                                     Exit Sub
                                 End If
                             End If
@@ -204,10 +189,165 @@ Partial Friend Class MainFrm
             MsgBox(ex.Message)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Shows a message in the status bar: its name, with spaces for the underscores.
+    ''' </summary>
+    Friend Sub S(ByVal msg As Messages)
+        tlstpMessages.Text = msg.ToString.Replace("_", " ")
+        sttpMain.Refresh()
+    End Sub
+
+    ''' <summary>
+    ''' Makes an editor tab for a language (php, html or css) and selects it. Without a path the
+    ''' tab is untitled and numbered with TabNos; with one, it holds that file, and its Tag the path.
+    ''' The editor is the page's Controls(0).
+    ''' </summary>
+    Private Sub NewTab(ByVal language As String, Optional ByVal filename As String = Nothing)
+        Dim editor As New sciHighlighter(language)
+        Dim page As New TabPage
+        editor.Dock = DockStyle.Fill
+        editor.ContextMenuStrip = ctxMain
+        editor.Printing.PageSettings = printsettings
+        editor.Styles.Default.BackColor = My.Settings.Backcolor
+        editor.Styles.Default.Font = My.Settings.Font
+        editor.Margins.Margin0.Width = If(My.Settings.Linenumbers, 30, 0)
+        If filename Is Nothing Then
+            TabNos += 1
+            page.Text = "Untitled" & TabNos & "." & language
+        Else
+            editor.Text = File.ReadAllText(filename)
+            editor.UndoRedo.EmptyUndoBuffer()
+            editor.Modified = False
+            page.Text = Path.GetFileName(filename)
+            page.Tag = filename
+        End If
+        page.ImageIndex = 0
+        page.Controls.Add(editor)
+        tabCRight.TabPages.Add(page)
+        tabCRight.SelectedTab = page
+        scn = editor
+        Me.Text = "PHPDuke - " & page.Text
+        SetTabItems(True)
+        editor.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Enables or disables the items that act on an open tab.
+    ''' </summary>
+    Private Sub SetTabItems(ByVal enabled As Boolean)
+        For Each item As ToolStripItem In New ToolStripItem() {SaveToolStripMenuItem, SaveasToolStripMenuItem, butSave, butFind, PageSetupToolStripMenuItem, PrintPreviewToolStripMenuItem, PrintToolStripMenuItem, RunAsIsToolStripMenuItem, RunFromHttpToolStripMenuItem, RunFromRemoteToolStripMenuItem, butRun, butRunbrowser, butRunServer, butRunExternal}
+            item.Enabled = enabled
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Saves the selected tab to the path in its Tag. When saveAs is set or the tab was never
+    ''' saved, a save dialog asks for the path first, and its answer is returned unless it is OK.
+    ''' </summary>
+    Friend Function SaveFile(ByVal saveAs As Boolean) As DialogResult
+        If tabCRight.SelectedTab Is Nothing Then Return Windows.Forms.DialogResult.Cancel
+        Dim page As TabPage = tabCRight.SelectedTab
+        Dim filename As String = CStr(page.Tag)
+        If saveAs OrElse String.IsNullOrEmpty(filename) Then
+            Dim sfd As New SaveFileDialog
+            sfd.FileName = page.Text
+            sfd.InitialDirectory = If(String.IsNullOrEmpty(filename), My.Settings.PROJECT_LOC, Path.GetDirectoryName(filename))
+            sfd.Filter = "PHP files (*.php)|*.php|HTML files (*.html;*.htm)|*.html;*.htm|CSS files (*.css)|*.css|All files (*.*)|*.*"
+            sfd.FilterIndex = Array.IndexOf(New String() {"php", "html", "css"}, sciHighlighter.LanguageOf(page.Text)) + 1
+            Dim ans As DialogResult = sfd.ShowDialog(Me)
+            If ans <> Windows.Forms.DialogResult.OK Then Return ans
+            filename = sfd.FileName
+        End If
+        Dim editor As sciHighlighter = CType(page.Controls(0), sciHighlighter)
+        File.WriteAllText(filename, editor.Text)
+        page.Tag = filename
+        page.Text = Path.GetFileName(filename)
+        editor.Modified = False
+        Me.Text = "PHPDuke - " & page.Text
+        Return Windows.Forms.DialogResult.OK
+    End Function
+
+    ''' <summary>
+    ''' Opens a file in a new tab, or selects its tab when it is open already.
+    ''' </summary>
+    Friend Sub OpenThisFile(ByVal filetoopen As String)
+        Try
+            For Each page As TabPage In tabCRight.TabPages
+                If CStr(page.Tag) = filetoopen Then
+                    tabCRight.SelectedTab = page
+                    Exit Sub
+                End If
+            Next
+            NewTab(sciHighlighter.LanguageOf(filetoopen), filetoopen)
+        Catch ex As Exception
+            comFun.DE(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Closes the tabs given. Modified ones are listed in MultiSaver first: Yes saves the chosen
+    ''' ones, No discards them, and Cancel, or a save that is cancelled, keeps all the tabs open.
+    ''' </summary>
+    Private Sub CloseTabs(ByVal pages As TabPage())
+        Dim sfwin As New MultiSaver
+        For Each page As TabPage In pages
+            If CType(page.Controls(0), sciHighlighter).Modified Then sfwin.lstSavefiles.Items.Add(If(page.Tag, page.Text))
+        Next
+        If sfwin.lstSavefiles.Items.Count > 0 Then
+            Dim ans As DialogResult = sfwin.ShowDialog(Me)
+            If ans = Windows.Forms.DialogResult.Cancel Then Exit Sub
+            If ans = Windows.Forms.DialogResult.Yes Then
+                For Each page As TabPage In pages
+                    If Array.IndexOf(sfwin.Savefiles, CStr(If(page.Tag, page.Text))) >= 0 Then
+                        tabCRight.SelectedTab = page
+                        If SaveFile(False) <> Windows.Forms.DialogResult.OK Then Exit Sub
+                    End If
+                Next
+            End If
+        End If
+        For Each page As TabPage In pages
+            tabCRight.TabPages.Remove(page)
+            page.Dispose()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Reads a project folder into tvwLeft. With clear set, the tree is emptied and the folder is
+    ''' its root; else the folder's contents go under node. Each node's Tag is its full path, and
+    ''' its image tells its kind: the root 0, folders 5 (6 when selected), php 1, html 2, xml and
+    ''' css 4, other files 3.
+    ''' </summary>
+    Friend Sub ReadProject(ByVal folder As String, ByVal clear As Boolean, ByVal node As TreeNode)
+        If clear Then
+            tvwLeft.Nodes.Clear()
+            node = tvwLeft.Nodes.Add(folder, Path.GetFileName(folder.TrimEnd(Path.DirectorySeparatorChar)), 0, 0)
+            node.Tag = folder
+        End If
+        For Each subfolder As String In Directory.GetDirectories(folder)
+            Dim child As TreeNode = node.Nodes.Add(subfolder, Path.GetFileName(subfolder), 5, 6)
+            child.Tag = subfolder
+            ReadProject(subfolder, False, child)
+        Next
+        For Each filename As String In Directory.GetFiles(folder)
+            Dim image As Integer
+            Select Case Path.GetExtension(filename).ToLower
+                Case ".php"
+                    image = 1
+                Case ".html", ".htm"
+                    image = 2
+                Case ".xml", ".css"
+                    image = 4
+                Case Else
+                    image = 3
+            End Select
+            node.Nodes.Add(filename, Path.GetFileName(filename), image, image).Tag = filename
+        Next
+    End Sub
 #End Region
 
 #Region "Form Load"
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             HtmlToolbar1.LoadTags()
             ' ReadTemplates must finish before bw starts, because both use comFun.SQCMD and

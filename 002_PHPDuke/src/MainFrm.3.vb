@@ -24,6 +24,39 @@ Partial Class MainFrm
             comFun.DE(ex)
         End Try
     End Sub
+
+    Private Sub AddNewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewToolStripMenuItem.Click
+        ' The Snippet dialog inserts the row and reads the list again.
+        Dim snp As New Snippet
+        snp.ShowDialog(Me)
+    End Sub
+
+    Private Sub EditSnippetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditSnippetToolStripMenuItem.Click
+        If lstSnippets.SelectedItem Is Nothing Then Exit Sub
+        Dim snp As New Snippet(lstSnippets.SelectedItem.ToString())
+        snp.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>
+    ''' Inserts the selected snippet at the caret of the current editor, with the backticks that
+    ''' the Snippet dialog stores turned back into quotes.
+    ''' </summary>
+    Private Sub lstSnippets_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstSnippets.DoubleClick
+        If lstSnippets.SelectedItem Is Nothing OrElse tabCRight.SelectedTab Is Nothing Then Exit Sub
+        Try
+            Dim cmd As New Finisar.SQLite.SQLiteCommand
+            comFun.ConnectionOpen()
+            cmd.Connection = comFun.SQCN
+            cmd.CommandText = "SELECT VALUE FROM TEMPLATES WHERE NAME=@NAME AND LANGUAGE='ANY'"
+            cmd.Parameters.AddWithValue("@NAME", lstSnippets.SelectedItem.ToString())
+            Dim value As Object = cmd.ExecuteScalar()
+            cmd.Dispose()
+            comFun.SQCN.Close()
+            If value IsNot Nothing Then CType(tabCRight.SelectedTab.Controls.Item(0), sciHighlighter).InsertText(value.ToString().Replace("`", "'"))
+        Catch ex As Exception
+            comFun.DE(ex)
+        End Try
+    End Sub
 #End Region
 
 #Region "HTML-Toolbar"

@@ -135,6 +135,61 @@ Namespace My
             Set
                 Me("REMOTE_SERVER") = value
             End Set
+        End Property        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("White")>  _
+        Public Property Backcolor() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("Backcolor"),Global.System.Drawing.Color)
+            End Get
+            Set
+                Me("Backcolor") = value
+            End Set
+        End Property        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Courier New, 9.75pt")>  _
+        Public Property Font() As Global.System.Drawing.Font
+            Get
+                Return CType(Me("Font"),Global.System.Drawing.Font)
+            End Get
+            Set
+                Me("Font") = value
+            End Set
+        End Property        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
+        Public Property Linenumbers() As Boolean
+            Get
+                Return CType(Me("Linenumbers"),Boolean)
+            End Get
+            Set
+                Me("Linenumbers") = value
+            End Set
+        End Property        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
+        Public Property ShowProject() As Boolean
+            Get
+                Return CType(Me("ShowProject"),Boolean)
+            End Get
+            Set
+                Me("ShowProject") = value
+            End Set
+        End Property        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
+        Public Property ShowFTP() As Boolean
+            Get
+                Return CType(Me("ShowFTP"),Boolean)
+            End Get
+            Set
+                Me("ShowFTP") = value
+            End Set
         End Property
     End Class
 End Namespace
