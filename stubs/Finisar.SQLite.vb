@@ -1,16 +1,16 @@
 ' Stand-in for Finisar's SQLite provider (Finisar.SQLite), which is not to be had here: the
 ' members that PHPDuke calls, handing the work on to Mono's SQLite provider (Mono.Data.Sqlite).
-Imports Mono.Data.Sqlite
+Imports MonoSqlite = Mono.Data.Sqlite
 
 Namespace Global.Finisar.SQLite
 
     Public Class SQLiteConnection
         Implements IDisposable
 
-        Friend ReadOnly Inner As SqliteConnection
+        Friend ReadOnly Inner As MonoSqlite.SqliteConnection
 
         Public Sub New(ByVal connectionString As String)
-            Inner = New SqliteConnection(connectionString)
+            Inner = New MonoSqlite.SqliteConnection(connectionString)
         End Sub
 
         Public ReadOnly Property State() As ConnectionState
@@ -35,7 +35,7 @@ Namespace Global.Finisar.SQLite
     Public Class SQLiteCommand
         Implements IDisposable
 
-        Private ReadOnly Inner As New SqliteCommand
+        Private ReadOnly Inner As New MonoSqlite.SqliteCommand
         Private mConnection As SQLiteConnection
 
         Public Property CommandText() As String
@@ -57,7 +57,7 @@ Namespace Global.Finisar.SQLite
             End Set
         End Property
 
-        Public ReadOnly Property Parameters() As SqliteParameterCollection
+        Public ReadOnly Property Parameters() As MonoSqlite.SqliteParameterCollection
             Get
                 Return Inner.Parameters
             End Get
@@ -83,9 +83,9 @@ Namespace Global.Finisar.SQLite
     Public Class SQLiteDataReader
         Implements IDisposable
 
-        Private ReadOnly Inner As SqliteDataReader
+        Private ReadOnly Inner As MonoSqlite.SqliteDataReader
 
-        Friend Sub New(ByVal reader As SqliteDataReader)
+        Friend Sub New(ByVal reader As MonoSqlite.SqliteDataReader)
             Inner = reader
         End Sub
 

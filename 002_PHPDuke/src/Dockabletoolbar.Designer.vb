@@ -49,6 +49,7 @@ Partial Class Dockabletoolbar
         '
         'butToggle
         '
+        Me.butToggle.BackColor = System.Drawing.SystemColors.Control
         Me.butToggle.Dock = System.Windows.Forms.DockStyle.Right
         Me.butToggle.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.butToggle.Location = New System.Drawing.Point(131, 0)
