@@ -1,0 +1,154 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs the tests' bodies on one UI thread, where the program's default forms live, and answers
+''' the dialogs that the program opens.
+''' </summary>
+Friend Module UI
+    Private marshal As Control
+    Private ReadOnly started As New ManualResetEvent(False)
+
+    ''' <summary>
+    ''' Runs body on the UI thread; a failure in it is the test's failure.
+    ''' </summary>
+    Friend Sub Run(ByVal body As Action)
+        SyncLock started
+            If marshal Is Nothing Then
+                ' The program's data beside it starts fresh: the database is made again from PHPDuke.sql.
+                For Each name As String In {"PHPDuke.db", "Accounts.xml", "ftp.log"}
+                    File.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name))
+                Next
+                Dim ui As New Thread(Sub()
+                                         marshal = New Control
+                                         marshal.CreateControl()
+                                         started.Set()
+                                         Application.Run()
+                                     End Sub)
+                ui.IsBackground = True
+                ui.SetApartmentState(ApartmentState.STA)
+                ui.Start()
+                started.WaitOne()
+            End If
+        End SyncLock
+        Dim failure As Exception = Nothing
+        marshal.Invoke(Sub()
+                           Try
+                               body()
+                           Catch ex As Exception
+                               failure = ex
+                           End Try
+                       End Sub)
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>
+    ''' The main form as the program makes it (My.Forms' default instance), shown and loaded, with
+    ''' the built-in functions read by its background worker.
+    ''' </summary>
+    Friend Function Main() As MainFrm
+        Dim frm As MainFrm = Global.PHPDuke.My.MyProject.Forms.MainFrm
+        If Not frm.Visible Then frm.Show()
+        WaitFor(Function() comFun.FuncList.Count > 0)
+        Return frm
+    End Function
+
+    ''' <summary>
+    ''' The editor of the selected tab.
+    ''' </summary>
+    Friend Function Editor() As sciHighlighter
+        Return CType(Main.tabCRight.SelectedTab.Controls(0), sciHighlighter)
+    End Function
+
+    ''' <summary>
+    ''' Pumps messages until condition holds; fails after ten seconds.
+    ''' </summary>
+    Friend Sub WaitFor(ByVal condition As Func(Of Boolean))
+        Dim limit As Date = Now.AddSeconds(10)
+        Do Until condition()
+            If Now > limit Then Throw New TimeoutException("The condition did not come true.")
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' Runs body, and hands the first form that opens meanwhile to answer, which must close it
+    ''' when it is modal. Returns that form, or Nothing when none opened.
+    ''' </summary>
+    Friend Function Answer(ByVal answerer As Action(Of Form), ByVal body As Action) As Form
+        Dim before As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim opened As Form = Nothing
+        Dim timer As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms
+                                       If opened Is Nothing AndAlso f.Visible AndAlso Not before.Contains(f) Then
+                                           opened = f
+                                           timer.Stop()
+                                           answerer(f)
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        body()
+        If opened Is Nothing Then
+            Dim limit As Date = Now.AddSeconds(2)
+            Do While opened Is Nothing AndAlso Now < limit
+                Application.DoEvents()
+                Thread.Sleep(20)
+            Loop
+        End If
+        timer.Stop()
+        timer.Dispose()
+        Return opened
+    End Function
+
+    ''' <summary>
+    ''' Clicks the button of a form whose text, without its access key, is text.
+    ''' </summary>
+    Friend Sub Click(ByVal parent As Control, ByVal text As String)
+        Dim button As Button = Find(Of Button)(parent, Function(b) b.Text.Replace("&", "") = text)
+        If button Is Nothing Then Throw New InvalidOperationException("No button " & text & " on " & parent.Text)
+        button.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' The first control of a kind under parent that matches.
+    ''' </summary>
+    Friend Function Find(Of T As Control)(ByVal parent As Control, ByVal match As Func(Of T, Boolean)) As T
+        For Each c As Control In parent.Controls
+            Dim hit As T = TryCast(c, T)
+            If hit IsNot Nothing AndAlso match(hit) Then Return hit
+            hit = Find(Of T)(c, match)
+            If hit IsNot Nothing Then Return hit
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' The text of a message box, read from Mono's message box form.
+    ''' </summary>
+    Friend Function MessageOf(ByVal box As Form) As String
+        Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+    End Function
+
+    ''' <summary>
+    ''' Answers a file dialog with a path and its Open or Save button.
+    ''' </summary>
+    Friend Sub ChooseFile(ByVal dialog As Form, ByVal filename As String)
+        Find(Of ComboBox)(dialog, Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = filename
+        Dim button As Button = Find(Of Button)(dialog, Function(b) b.Text.Replace("&", "") = "Save" OrElse b.Text.Replace("&", "") = "Open")
+        button.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' A new empty folder for a test.
+    ''' </summary>
+    Friend Function NewFolder() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "phpduke-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+End Module
