@@ -11,6 +11,11 @@ Namespace Global.ScintillaNet
         Implements ISupportInitialize
 
         Private mModified As Boolean
+        ' The text before each change, newest last, and the texts that Undo took back.
+        Private ReadOnly undoTexts As New List(Of String)
+        Private ReadOnly redoTexts As New List(Of String)
+        Private lastText As String = ""
+        Private restoring As Boolean
 
         Public ReadOnly Property ConfigurationManager As New ConfigurationManager
         Public ReadOnly Property Margins As New MarginCollection
@@ -63,9 +68,75 @@ Namespace Global.ScintillaNet
             SelectedText = text
         End Sub
 
+        ''' <summary>The clipboard takes and gives plain text, as a code editor's does.</summary>
+        Public Shadows Sub Cut()
+            Copy()
+            SelectedText = ""
+        End Sub
+
+        Public Shadows Sub Copy()
+            If SelectionLength > 0 Then Clipboard.SetText(SelectedText)
+        End Sub
+
+        Public Shadows Sub Paste()
+            If Clipboard.ContainsText() Then SelectedText = Clipboard.GetText()
+        End Sub
+
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+            Select Case keyData
+                Case Keys.Control Or Keys.X
+                    Cut()
+                Case Keys.Control Or Keys.C
+                    Copy()
+                Case Keys.Control Or Keys.V
+                    Paste()
+                Case Keys.Control Or Keys.Z
+                    UndoRedo.Undo()
+                Case Keys.Control Or Keys.Y
+                    UndoRedo.Redo()
+                Case Else
+                    Return MyBase.ProcessCmdKey(msg, keyData)
+            End Select
+            Return True
+        End Function
+
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            If Not restoring Then
+                undoTexts.Add(lastText)
+                If undoTexts.Count > 500 Then undoTexts.RemoveAt(0)
+                redoTexts.Clear()
+            End If
+            lastText = Text
             Modified = True
             MyBase.OnTextChanged(e)
+        End Sub
+
+        ''' <summary>Puts back the newest text of one list, keeping the present text in the other.</summary>
+        Friend Sub Restore(ByVal source As List(Of String), ByVal keeper As List(Of String))
+            If source.Count = 0 Then Return
+            Dim caret As Integer = CurrentPos
+            keeper.Add(Text)
+            restoring = True
+            Text = source(source.Count - 1)
+            restoring = False
+            source.RemoveAt(source.Count - 1)
+            CurrentPos = Math.Min(caret, TextLength)
+        End Sub
+
+        Friend ReadOnly Property UndoTextCount(ByVal redo As Boolean) As Integer
+            Get
+                Return If(redo, redoTexts, undoTexts).Count
+            End Get
+        End Property
+
+        Friend Sub ForgetChanges()
+            undoTexts.Clear()
+            redoTexts.Clear()
+            lastText = Text
+        End Sub
+
+        Friend Sub UndoChange(ByVal redo As Boolean)
+            If redo Then Restore(redoTexts, undoTexts) Else Restore(undoTexts, redoTexts)
         End Sub
 
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
@@ -172,26 +243,26 @@ Namespace Global.ScintillaNet
 
         Public ReadOnly Property CanUndo() As Boolean
             Get
-                Return editor.CanUndo
+                Return editor.UndoTextCount(False) > 0
             End Get
         End Property
 
         Public ReadOnly Property CanRedo() As Boolean
             Get
-                Return editor.CanRedo
+                Return editor.UndoTextCount(True) > 0
             End Get
         End Property
 
         Public Sub Undo()
-            editor.Undo()
+            editor.UndoChange(False)
         End Sub
 
         Public Sub Redo()
-            editor.Redo()
+            editor.UndoChange(True)
         End Sub
 
         Public Sub EmptyUndoBuffer()
-            editor.ClearUndo()
+            editor.ForgetChanges()
         End Sub
     End Class
 
@@ -289,7 +360,7 @@ Namespace Global.ScintillaNet
                     FindNext(what)
                 Case "Replace all"
                     editor.Select(0, 0)
-                    Do While editor.Find(what, editor.CurrentPos, RichTextBoxFinds.None) >= 0
+                    Do While Match(what, editor.CurrentPos)
                         editor.SelectedText = txtReplace.Text
                     Loop
                 Case Else
@@ -297,9 +368,16 @@ Namespace Global.ScintillaNet
             End Select
         End Sub
 
+        ''' <summary>Selects the first match from a position on, if there is one.</summary>
+        Private Function Match(ByVal what As String, ByVal start As Integer) As Boolean
+            Dim at As Integer = editor.Text.IndexOf(what, start, StringComparison.OrdinalIgnoreCase)
+            If at >= 0 Then editor.Select(at, what.Length)
+            Return at >= 0
+        End Function
+
         ''' <summary>Selects the next match after the caret, going on from the top at the end.</summary>
         Private Sub FindNext(ByVal what As String)
-            If editor.Find(what, editor.CurrentPos, RichTextBoxFinds.None) < 0 AndAlso editor.Find(what, 0, RichTextBoxFinds.None) < 0 Then
+            If Not Match(what, editor.CurrentPos) AndAlso Not Match(what, 0) Then
                 MessageBox.Show(window, "'" & what & "' was not found.", window.Text)
             End If
         End Sub
