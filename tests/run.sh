@@ -6,6 +6,6 @@ cd "$(dirname "$0")/PHPDuke.Tests"
 dotnet build -nologo -v quiet
 packages=$(dotnet nuget locals global-packages --list | sed 's/^[^:]*: *//')
 XDG_DATA_HOME=$(mktemp -d) XDG_CONFIG_HOME=$(mktemp -d) MONO_IOMAP=all \
-    timeout 900 xvfb-run -a -s "-screen 0 1280x1024x24" \
+    timeout 900 xvfb-run -a -e /tmp/xvfb-run.err -s "-screen 0 1280x1024x24" \
     mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
     bin/Debug/net48/PHPDuke.Tests.dll -noshadow -parallel none

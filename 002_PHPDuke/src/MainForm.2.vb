@@ -479,6 +479,7 @@ Partial Friend Class MainFrm
 
         ' This assumes ReadProject leaves at least one root node.
         tvwLeft.Nodes(0).Expand()
+        S(Messages.Ready)
     End Sub
 
     Private Sub PHPToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PHPToolStripMenuItem2.Click

@@ -151,4 +151,24 @@ Friend Module UI
         Directory.CreateDirectory(folder)
         Return folder
     End Function
+    ''' <summary>
+    ''' The program's settings.
+    ''' </summary>
+    Friend Function Settings() As Global.PHPDuke.My.MySettings
+        Return Global.PHPDuke.My.MySettings.Default
+    End Function
+
+    ''' <summary>
+    ''' Presses a key in a control, as the keyboard does.
+    ''' </summary>
+    Friend Sub Press(ByVal target As Control, ByVal key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {New KeyEventArgs(key)})
+    End Sub
+
+    ''' <summary>
+    ''' Double-clicks a control, as the mouse does.
+    ''' </summary>
+    Friend Sub DoubleClick(ByVal target As Control)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {EventArgs.Empty})
+    End Sub
 End Module
