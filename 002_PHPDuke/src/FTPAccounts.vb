@@ -19,6 +19,10 @@ Public Class FTPAccounts
         Try
             dgvAccounts.EndEdit()
             BindingContext(AccountsData, "AccountList").EndCurrentEdit()
+            ' A row without a name is no account: the grid's empty new row is not kept.
+            For Each row As Accounts.AccountListRow In AccountsData.AccountList.Select("Accountname IS NULL")
+                row.Delete()
+            Next
             AccountsData.WriteXml(comFun.ACCOUNTS_PATH)
             MainFrm.FtpLister1.LoadAccounts()
         Catch ex As Exception
