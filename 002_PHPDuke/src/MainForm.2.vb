@@ -131,11 +131,11 @@ Partial Friend Class MainFrm
 
     Private Sub PHPHelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PHPHelpToolStripMenuItem.Click
         ' The help file opens with its associated program, and nothing happens if it is missing.
-        If File.Exists(My.Settings.PHPHELP_PATH) Then Process.Start(My.Settings.PHPHELP_PATH.Trim)
+        If File.Exists(My.Settings.PHPHELP_PATH) Then comFun.OpenWithItsProgram(My.Settings.PHPHELP_PATH.Trim)
     End Sub
 
     Private Sub HTMLHelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HTMLHelpToolStripMenuItem.Click
-        If File.Exists(My.Settings.HTMLHELP_PATH) Then Process.Start(My.Settings.HTMLHELP_PATH)
+        If File.Exists(My.Settings.HTMLHELP_PATH) Then comFun.OpenWithItsProgram(My.Settings.HTMLHELP_PATH)
     End Sub
 
     Private Sub Dockabletoolbar1_Maximized() Handles Dockabletoolbar1.Maximized

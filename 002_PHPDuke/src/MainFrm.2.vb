@@ -358,7 +358,7 @@ Partial Friend Class MainFrm
             FtpLister1.LoadAccounts()
             ' The log file is created only when missing, so an existing log is kept.
             If Not File.Exists(comFun.LOGFILE_PATH) Then
-                File.Create(comFun.LOGFILE_PATH)
+                File.Create(comFun.LOGFILE_PATH).Close()
             End If
             ' Runs last so the display settings also cover anything set up above.
             ResetStyles()

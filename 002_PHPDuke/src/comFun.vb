@@ -40,6 +40,18 @@ Module comFun
     End Sub
 
     ''' <summary>
+    ''' Opens a file with the program that the system gives its kind. Mono's Process.Start does not
+    ''' hand a document to an opener on Linux, so there xdg-open is started itself.
+    ''' </summary>
+    Friend Sub OpenWithItsProgram(ByVal filename As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & filename & """")
+        Else
+            Process.Start(filename)
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Shows an error to the user.
     ''' </summary>
     Friend Sub DE(ByVal ex As Exception)

@@ -122,4 +122,31 @@ Public Class FtpTests
                    Assert.Contains("530", log)
                End Sub)
     End Sub
+    <Fact>
+    Public Sub Exit_ClosesTheWindow_AndWritesTheSessionsFTPLog()
+        UI.Run(Sub()
+                   SaveAccount("secret")
+                   File.Delete(comFun.LOGFILE_PATH)
+                   ' A second main window, with lists of its own for its background worker to fill.
+                   Dim details As Collection = comFun.FuncDetails, names As SortedList(Of String, String) = comFun.FuncList
+                   comFun.FuncDetails = New Collection
+                   comFun.FuncList = New SortedList(Of String, String)
+                   Dim second As New MainFrm
+                   Try
+                       second.Show()
+                       UI.WaitFor(Function() comFun.FuncList.Count > 0)
+                       second.FtpLister1.cboAccounts.SelectedItem = "local"
+                       second.FtpLister1.butConnect.PerformClick()
+                       second.ExitToolStripMenuItem.PerformClick()
+                       Assert.True(second.IsDisposed)
+                       Assert.Contains("ftp://127.0.0.1:" & server.Port & "/", File.ReadAllText(comFun.LOGFILE_PATH))
+                   Finally
+                       comFun.FuncDetails = details
+                       comFun.FuncList = names
+                       ' Closing let the shared connection go, as the program's end does.
+                       comFun.SQCN = New Finisar.SQLite.SQLiteConnection("Data Source=" & comFun.DB_PATH & ";Version=3;")
+                       comFun.SQCMD = New Finisar.SQLite.SQLiteCommand
+                   End Try
+               End Sub)
+    End Sub
 End Class
