@@ -30,6 +30,16 @@ Friend Module UI
                 ui.SetApartmentState(ApartmentState.STA)
                 ui.Start()
                 started.WaitOne()
+                ' When the tests are done, the forms go and the UI thread ends before the runner unloads them.
+                AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                                     marshal.Invoke(Sub()
+                                                                                        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                                                                            f.Dispose()
+                                                                                        Next
+                                                                                        Application.ExitThread()
+                                                                                    End Sub)
+                                                                     ui.Join(5000)
+                                                                 End Sub
             End If
         End SyncLock
         Dim failure As Exception = Nothing
