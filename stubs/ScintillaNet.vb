@@ -334,9 +334,10 @@ Namespace Global.ScintillaNet
                 window = New Form With {.Text = "Find and replace", .FormBorderStyle = FormBorderStyle.FixedToolWindow, .ClientSize = New Size(330, 90), .ShowInTaskbar = False}
                 txtFind = New TextBox With {.Location = New Point(90, 8), .Width = 230}
                 txtReplace = New TextBox With {.Location = New Point(90, 34), .Width = 230}
-                replaceOnly = New Control() {New Label With {.Text = "Replace with", .Location = New Point(8, 37), .AutoSize = True}, txtReplace, MakeButton("Replace", 112), MakeButton("Replace all", 216)}
-                window.Controls.AddRange(New Control() {New Label With {.Text = "Find what", .Location = New Point(8, 11), .AutoSize = True}, txtFind, MakeButton("Find next", 8)})
-                window.Controls.AddRange(replaceOnly)
+                Dim lblReplace As New Label With {.Text = "Replace with", .Location = New Point(8, 37), .AutoSize = True}
+                Dim butFindNext As Button = MakeButton("Find next", 8), butReplace As Button = MakeButton("Replace", 112), butReplaceAll As Button = MakeButton("Replace all", 216)
+                replaceOnly = New Control() {lblReplace, txtReplace, butReplace, butReplaceAll}
+                window.Controls.AddRange(New Control() {New Label With {.Text = "Find what", .Location = New Point(8, 11), .AutoSize = True}, txtFind, lblReplace, txtReplace, butFindNext, butReplace, butReplaceAll})
             End If
             For Each c As Control In replaceOnly
                 c.Visible = replacing

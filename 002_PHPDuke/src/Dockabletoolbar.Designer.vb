@@ -52,6 +52,8 @@ Partial Class Dockabletoolbar
         Me.butToggle.BackColor = System.Drawing.SystemColors.Control
         Me.butToggle.Dock = System.Windows.Forms.DockStyle.Right
         Me.butToggle.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.butToggle.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Bold)
+        Me.butToggle.Padding = New System.Windows.Forms.Padding(0)
         Me.butToggle.Location = New System.Drawing.Point(131, 0)
         Me.butToggle.Name = "butToggle"
         Me.butToggle.Size = New System.Drawing.Size(19, 19)

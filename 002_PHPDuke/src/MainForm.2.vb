@@ -623,8 +623,12 @@ Partial Friend Class MainFrm
         S(Messages.Opening_project)
         My.Settings.PROJECT_LOC = fbd.SelectedPath
         My.Settings.Save()
-        ReadProject(My.Settings.PROJECT_LOC, True, Nothing)
-        tvwLeft.Nodes(0).Expand()
+        Try
+            ReadProject(My.Settings.PROJECT_LOC, True, Nothing)
+            tvwLeft.Nodes(0).Expand()
+        Catch ex As Exception
+            comFun.DE(ex)
+        End Try
         S(Messages.Ready)
     End Sub
 

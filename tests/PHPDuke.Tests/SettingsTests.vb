@@ -35,6 +35,9 @@ Public Class SettingsTests
                        Assert.False(frm.Dockabletoolbar2.Visible)
                        Assert.False(frm.Splitter2.Visible)
                        Assert.True(frm.Dockabletoolbar1.Visible)
+                       UI.Settings.Reload()
+                       Assert.Equal(Color.LightYellow, UI.Settings.Backcolor)
+                       Assert.False(UI.Settings.ShowFTP)
                    Finally
                        UI.Settings.Reset()
                        frm.ResetStyles()
@@ -94,6 +97,23 @@ Public Class SettingsTests
                    UI.WaitFor(Function() File.Exists(opened))
                    Threading.Thread.Sleep(200)
                    Assert.Equal(help, File.ReadAllText(opened).Trim)
+               End Sub)
+    End Sub
+    <Fact>
+    Public Sub ASaveOfOneSetting_KeepsTheOthersAtTheirDefaultsAfterARestart()
+        UI.Run(Sub()
+                   ' As at a first start: no settings file yet.
+                   Dim folder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+                   For Each config As String In Directory.GetFiles(folder, "user.config", SearchOption.AllDirectories)
+                       File.Delete(config)
+                   Next
+                   UI.Settings.Reload()
+                   UI.Main.CloseProjectToolStripMenuItem.PerformClick()
+                   Dim saved As String = Directory.GetFiles(folder, "user.config", SearchOption.AllDirectories).Single()
+                   Dim values = XDocument.Load(saved).Descendants("setting").ToDictionary(Function(x) x.Attribute("name").Value, Function(x) x.Element("value").Value)
+                   Assert.Equal("*.php", values("DEFAULT_FILTER"))
+                   Assert.Equal("White", values("Backcolor"))
+                   Assert.Equal("True", values("Linenumbers"))
                End Sub)
     End Sub
 End Class

@@ -8,6 +8,8 @@ Imports System.Threading
 ''' </summary>
 Friend Module UI
     Private marshal As Control
+    ' The tests' folders, removed when they are done.
+    Private ReadOnly TestRoot As String = Path.Combine(Path.GetTempPath(), "phpduke-tests-" & Process.GetCurrentProcess.Id)
     Private ReadOnly started As New ManualResetEvent(False)
 
     ''' <summary>
@@ -39,6 +41,7 @@ Friend Module UI
                                                                                         Application.ExitThread()
                                                                                     End Sub)
                                                                      ui.Join(5000)
+                                                                     If Directory.Exists(TestRoot) Then Directory.Delete(TestRoot, True)
                                                                  End Sub
             End If
         End SyncLock
@@ -157,7 +160,7 @@ Friend Module UI
     ''' A new empty folder for a test.
     ''' </summary>
     Friend Function NewFolder() As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "phpduke-" & Guid.NewGuid.ToString("N"))
+        Dim folder As String = Path.Combine(TestRoot, Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(folder)
         Return folder
     End Function
