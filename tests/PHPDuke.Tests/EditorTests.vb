@@ -10,12 +10,7 @@ Public Class EditorTests
     ''' Each test leaves no tab open.
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        UI.Run(Sub()
-                   For Each page As TabPage In UI.Main.tabCRight.TabPages
-                       CType(page.Controls(0), sciHighlighter).Modified = False
-                   Next
-                   UI.Main.tabCRight.TabPages.Clear()
-               End Sub)
+        UI.Run(AddressOf UI.CloseTabs)
     End Sub
 
     <Fact>

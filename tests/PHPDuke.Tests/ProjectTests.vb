@@ -17,7 +17,7 @@ Public Class ProjectTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        UI.Run(Sub() UI.Main.tabCRight.TabPages.Clear())
+        UI.Run(AddressOf UI.CloseTabs)
     End Sub
 
     ''' <summary>

@@ -5,12 +5,7 @@ Public Class SnippetTests
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        UI.Run(Sub()
-                   For Each page As TabPage In UI.Main.tabCRight.TabPages
-                       CType(page.Controls(0), sciHighlighter).Modified = False
-                   Next
-                   UI.Main.tabCRight.TabPages.Clear()
-               End Sub)
+        UI.Run(AddressOf UI.CloseTabs)
     End Sub
 
     Private Function Snippets() As IEnumerable(Of String)

@@ -75,6 +75,16 @@ Friend Module UI
     End Function
 
     ''' <summary>
+    ''' Closes every tab without asking, so that a test leaves none open.
+    ''' </summary>
+    Friend Sub CloseTabs()
+        For Each page As TabPage In Main.tabCRight.TabPages
+            CType(page.Controls(0), sciHighlighter).Modified = False
+        Next
+        Main.tabCRight.TabPages.Clear()
+    End Sub
+
+    ''' <summary>
     ''' Pumps messages until condition holds; fails after ten seconds.
     ''' </summary>
     Friend Sub WaitFor(ByVal condition As Func(Of Boolean))
