@@ -179,6 +179,8 @@ Public Class EditorTests
                    UI.Editor.InsertText("<?php echo 'printed'; ?>")
                    Dim preview As Form = UI.Answer(Sub(d) d.Close(), Sub() frm.PrintPreviewToolStripMenuItem.PerformClick())
                    Assert.IsType(Of PrintPreviewDialog)(preview)
+                   Assert.NotNull(UI.Answer(Sub(d) UI.Click(d, "Cancel"), Sub() frm.PageSetupToolStripMenuItem.PerformClick()))
+                   Assert.NotNull(UI.Answer(Sub(d) UI.Click(d, "Cancel"), Sub() frm.PrintToolStripMenuItem.PerformClick()))
                End Sub)
     End Sub
 

@@ -82,6 +82,12 @@ Public Class RunTests
                    Assert.False(frm.tlstpWeb.Enabled)
                    frm.tabText.SelectedIndex = 0
                    Assert.True(frm.tlstpWeb.Enabled)
+                   frm.txtURL.Text = "http://127.0.0.1:8080/"
+                   UI.Press(frm.txtURL.Control, Keys.Enter)
+                   For Each button As ToolStripButton In {frm.butBrowserback, frm.butBrowserfore, frm.butBrowserRefresh, frm.butBrowserStop}
+                       button.Enabled = True
+                       button.PerformClick()
+                   Next
                    frm.tlstpDocuments.PerformClick()
                    Assert.True(frm.pnlDocuments.Visible)
                    Assert.False(frm.pnlBrowser.Visible)
