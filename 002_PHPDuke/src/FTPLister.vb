@@ -65,7 +65,7 @@ Friend Class FTPLister
     ''' Nothing is returned.
     ''' </summary>
     Private Function Send(ByVal req As FtpWebRequest, Optional ByVal upload() As Byte = Nothing) As String
-        Dim answer As String = Nothing
+        Dim answer As String = Nothing, outcome As String
         Try
             If upload IsNot Nothing Then
                 Using stream As Stream = req.GetRequestStream()
@@ -76,12 +76,13 @@ Friend Class FTPLister
                 Using reader As New StreamReader(resp.GetResponseStream())
                     answer = reader.ReadToEnd()
                 End Using
-                log.AppendLine(Now.ToString("yyyy-MM-dd HH:mm:ss") & " " & req.Method & " " & req.RequestUri.ToString & " " & resp.StatusDescription.Trim)
+                outcome = resp.StatusDescription.Trim
             End Using
         Catch ex As Exception
-            log.AppendLine(Now.ToString("yyyy-MM-dd HH:mm:ss") & " " & req.Method & " " & req.RequestUri.ToString & " " & ex.Message)
+            outcome = ex.Message
             comFun.DE(ex)
         End Try
+        log.AppendLine(Now.ToString("yyyy-MM-dd HH:mm:ss") & " " & req.Method & " " & req.RequestUri.ToString & " " & outcome)
         Return answer
     End Function
 
