@@ -269,7 +269,6 @@ Namespace Global.ScintillaNet
     ''' <summary>Prints the editor's lines in its font, page after page.</summary>
     Public Class Printing
         Private ReadOnly editor As Scintilla
-        Private WithEvents document As New PrintDocument
         Private nextLine As Integer
 
         Public Property PageSettings As PageSettings
@@ -280,24 +279,32 @@ Namespace Global.ScintillaNet
 
         Public Sub PrintPreview()
             Using dlg As New PrintPreviewDialog
-                dlg.Document = document
+                dlg.Document = NewDocument()
                 dlg.ShowDialog(editor.FindForm())
             End Using
         End Sub
 
         Public Sub Print()
             Using dlg As New PrintDialog
-                dlg.Document = document
-                If dlg.ShowDialog(editor.FindForm()) = DialogResult.OK Then document.Print()
+                dlg.Document = NewDocument()
+                If dlg.ShowDialog(editor.FindForm()) = DialogResult.OK Then dlg.Document.Print()
             End Using
         End Sub
 
-        Private Sub document_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles document.BeginPrint
+        ' Each preview and print has a document of its own: Mono leaves a run's print controller on its document.
+        Private Function NewDocument() As PrintDocument
+            Dim document As New PrintDocument
+            AddHandler document.BeginPrint, AddressOf document_BeginPrint
+            AddHandler document.PrintPage, AddressOf document_PrintPage
+            Return document
+        End Function
+
+        Private Sub document_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs)
             nextLine = 0
-            If PageSettings IsNot Nothing Then document.DefaultPageSettings = PageSettings
+            If PageSettings IsNot Nothing Then CType(sender, PrintDocument).DefaultPageSettings = PageSettings
         End Sub
 
-        Private Sub document_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles document.PrintPage
+        Private Sub document_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
             Dim lines() As String = editor.Lines
             Dim lineHeight As Single = editor.Font.GetHeight(e.Graphics)
             Dim y As Single = e.MarginBounds.Top

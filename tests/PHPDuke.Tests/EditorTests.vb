@@ -172,17 +172,35 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub PrintPreview_ShowsTheEditorsPages()
+    Public Sub PrintPreview_ShowsTheEditorsPages_AndPrintSendsThemToThePrinter()
         UI.Run(Sub()
                    Dim frm As MainFrm = UI.Main()
                    frm.PHPToolStripMenuItem2.PerformClick()
                    UI.Editor.InsertText("<?php echo 'printed'; ?>")
+                   Dim jobs As Integer = PrinterJobs()
                    Dim preview As Form = UI.Answer(Sub(d) d.Close(), Sub() frm.PrintPreviewToolStripMenuItem.PerformClick())
                    Assert.IsType(Of PrintPreviewDialog)(preview)
                    Assert.NotNull(UI.Answer(Sub(d) UI.Click(d, "Cancel"), Sub() frm.PageSetupToolStripMenuItem.PerformClick()))
                    Assert.NotNull(UI.Answer(Sub(d) UI.Click(d, "Cancel"), Sub() frm.PrintToolStripMenuItem.PerformClick()))
+                   Assert.Equal(jobs, PrinterJobs())
+                   ' A print after a preview reaches the printer; a preview after a print does not.
+                   Assert.NotNull(UI.Answer(Sub(d) UI.Click(d, "OK"), Sub() frm.PrintToolStripMenuItem.PerformClick()))
+                   Assert.Equal(jobs + 1, PrinterJobs())
+                   Assert.IsType(Of PrintPreviewDialog)(UI.Answer(Sub(d) d.Close(), Sub() frm.PrintPreviewToolStripMenuItem.PerformClick()))
+                   Assert.Equal(jobs + 1, PrinterJobs())
                End Sub)
     End Sub
+
+    ''' <summary>
+    ''' How many jobs CUPS holds, done or not.
+    ''' </summary>
+    Private Shared Function PrinterJobs() As Integer
+        Using lpstat As Process = Process.Start(New ProcessStartInfo("lpstat", "-W all -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim output As String = lpstat.StandardOutput.ReadToEnd()
+            lpstat.WaitForExit()
+            Return output.Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries).Length
+        End Using
+    End Function
 
     <Fact>
     Public Sub Typing_OffersMatchingFunctions_AndShowsTheUsageAtTheCaret()
