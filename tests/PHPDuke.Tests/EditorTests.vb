@@ -192,13 +192,13 @@ Public Class EditorTests
     End Sub
 
     ''' <summary>
-    ''' How many jobs CUPS holds, done or not.
+    ''' The number of CUPS's newest job, done or not, or 0.
     ''' </summary>
     Private Shared Function PrinterJobs() As Integer
         Using lpstat As Process = Process.Start(New ProcessStartInfo("lpstat", "-W all -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
             Dim output As String = lpstat.StandardOutput.ReadToEnd()
             lpstat.WaitForExit()
-            Return output.Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries).Length
+            Return output.Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(line) CInt(line.Split(" "c)(0).Split("-"c).Last)).DefaultIfEmpty.Max
         End Using
     End Function
 
