@@ -177,24 +177,24 @@ Public Class EditorTests
                    Dim frm As MainFrm = UI.Main()
                    frm.PHPToolStripMenuItem2.PerformClick()
                    UI.Editor.InsertText("<?php echo 'printed'; ?>")
-                   Dim jobs As Integer = PrinterJobs()
+                   Dim job As Integer = NewestPrintJob()
                    Dim preview As Form = UI.Answer(Sub(d) d.Close(), Sub() frm.PrintPreviewToolStripMenuItem.PerformClick())
                    Assert.IsType(Of PrintPreviewDialog)(preview)
                    Assert.NotNull(UI.Answer(Sub(d) UI.Click(d, "Cancel"), Sub() frm.PageSetupToolStripMenuItem.PerformClick()))
                    Assert.NotNull(UI.Answer(Sub(d) UI.Click(d, "Cancel"), Sub() frm.PrintToolStripMenuItem.PerformClick()))
-                   Assert.Equal(jobs, PrinterJobs())
+                   Assert.Equal(job, NewestPrintJob())
                    ' A print after a preview reaches the printer; a preview after a print does not.
                    Assert.NotNull(UI.Answer(Sub(d) UI.Click(d, "OK"), Sub() frm.PrintToolStripMenuItem.PerformClick()))
-                   Assert.Equal(jobs + 1, PrinterJobs())
+                   Assert.Equal(job + 1, NewestPrintJob())
                    Assert.IsType(Of PrintPreviewDialog)(UI.Answer(Sub(d) d.Close(), Sub() frm.PrintPreviewToolStripMenuItem.PerformClick()))
-                   Assert.Equal(jobs + 1, PrinterJobs())
+                   Assert.Equal(job + 1, NewestPrintJob())
                End Sub)
     End Sub
 
     ''' <summary>
     ''' The number of CUPS's newest job, done or not, or 0.
     ''' </summary>
-    Private Shared Function PrinterJobs() As Integer
+    Private Shared Function NewestPrintJob() As Integer
         Using lpstat As Process = Process.Start(New ProcessStartInfo("lpstat", "-W all -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
             Dim output As String = lpstat.StandardOutput.ReadToEnd()
             lpstat.WaitForExit()
