@@ -572,7 +572,7 @@ Partial Class HTMLToolbar
         Me.butButton.Name = "butButton"
         Me.butButton.Size = New System.Drawing.Size(46, 20)
         Me.butButton.TabIndex = 10
-        Me.butButton.Tag = "<BUTTON>|<BUTTON>"
+        Me.butButton.Tag = "<BUTTON>|</BUTTON>"
         Me.butButton.UseVisualStyleBackColor = False
         '
         'butLabel
@@ -620,7 +620,7 @@ Partial Class HTMLToolbar
         Me.butFrame.Name = "butFrame"
         Me.butFrame.Size = New System.Drawing.Size(46, 20)
         Me.butFrame.TabIndex = 19
-        Me.butFrame.Tag = "<FRAME NAME="""" SRC=""|"">LBR|LBR</FRAME>"
+        Me.butFrame.Tag = "<FRAME NAME="""" SRC=""|"" />"
         Me.butFrame.UseVisualStyleBackColor = False
         '
         'butFrameset
@@ -680,7 +680,7 @@ Partial Class HTMLToolbar
         Me.butUL.Name = "butUL"
         Me.butUL.Size = New System.Drawing.Size(20, 20)
         Me.butUL.TabIndex = 32
-        Me.butUL.Tag = "<UL>LBR<LI>LBR|LBR</LI>LBR<UL>"
+        Me.butUL.Tag = "<UL>LBR<LI>LBR|LBR</LI>LBR</UL>"
         Me.butUL.UseVisualStyleBackColor = False
         '
         'butOL
@@ -692,7 +692,7 @@ Partial Class HTMLToolbar
         Me.butOL.Name = "butOL"
         Me.butOL.Size = New System.Drawing.Size(20, 20)
         Me.butOL.TabIndex = 31
-        Me.butOL.Tag = "<OL>LBR<LI>LBR|LBR</LI>LBR<OL>"
+        Me.butOL.Tag = "<OL>LBR<LI>LBR|LBR</LI>LBR</OL>"
         Me.butOL.UseVisualStyleBackColor = False
         '
         'butNewPara

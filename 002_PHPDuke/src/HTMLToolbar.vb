@@ -73,7 +73,7 @@ Friend Class HTMLToolbar
     End Sub
 
     Private Sub butDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butDelete.Click
-        If txtCustom.Text.Trim = "" Then Exit Sub
+        If lstCustomTags.SelectedItem Is Nothing Then Exit Sub
         Try
             ConnectionOpen()
             SQCMD.CommandText = "DELETE FROM HTMLTAGS WHERE TAG='{0}'"

@@ -45,6 +45,7 @@ Partial Friend Class MainFrm
         ' Cancel leaves every tab open. Yes saves the chosen files first. Any other answer falls
         ' through and closes all tabs, discarding changes.
         Dim Ans As DialogResult = sfwin.ShowDialog
+        sfwin.Dispose()
         If Ans = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
         If Ans = Windows.Forms.DialogResult.Yes Then
@@ -250,15 +251,14 @@ Partial Friend Class MainFrm
     End Sub
 
     ''' <summary>
-    ''' Panels switch only when this button becomes checked. The other button is unchecked every
-    ''' time, which raises its own CheckedChanged if it was checked.
+    ''' Panels switch, and the other button is unchecked, only when this button becomes checked.
     ''' </summary>
     Private Sub tlstpDocuments_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlstpDocuments.CheckedChanged
         If tlstpDocuments.Checked Then
             pnlDocuments.Visible = True
             pnlBrowser.Visible = False
+            tlstpBrowser.Checked = False
         End If
-        tlstpBrowser.Checked = False
     End Sub
 
     ''' <summary>
@@ -268,8 +268,8 @@ Partial Friend Class MainFrm
         If tlstpBrowser.Checked Then
             pnlDocuments.Visible = False
             pnlBrowser.Visible = True
+            tlstpDocuments.Checked = False
         End If
-        tlstpDocuments.Checked = False
     End Sub
 
     Private Sub tabText_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabText.SelectedIndexChanged

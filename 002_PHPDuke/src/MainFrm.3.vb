@@ -21,6 +21,7 @@ Partial Class MainFrm
             comFun.SQCN.Close()
             ReadTemplates()
         Catch ex As Exception
+            comFun.SQCN.Close()
             comFun.DE(ex)
         End Try
     End Sub
@@ -38,8 +39,7 @@ Partial Class MainFrm
     End Sub
 
     ''' <summary>
-    ''' Inserts the selected snippet at the caret of the current editor, with the backticks that
-    ''' the Snippet dialog stores turned back into quotes.
+    ''' Inserts the selected snippet at the caret of the current editor.
     ''' </summary>
     Private Sub lstSnippets_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstSnippets.DoubleClick
         If lstSnippets.SelectedItem Is Nothing OrElse tabCRight.SelectedTab Is Nothing Then Exit Sub
@@ -52,7 +52,7 @@ Partial Class MainFrm
             Dim value As Object = cmd.ExecuteScalar()
             cmd.Dispose()
             comFun.SQCN.Close()
-            If value IsNot Nothing Then CType(tabCRight.SelectedTab.Controls.Item(0), sciHighlighter).InsertText(value.ToString().Replace("`", "'"))
+            If value IsNot Nothing Then CType(tabCRight.SelectedTab.Controls.Item(0), sciHighlighter).InsertText(value.ToString())
         Catch ex As Exception
             comFun.DE(ex)
         End Try

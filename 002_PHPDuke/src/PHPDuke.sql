@@ -3,9 +3,8 @@ CREATE TABLE TEMPLATES(NAME TEXT NOT NULL, VALUE TEXT, LANGUAGE TEXT NOT NULL, P
 CREATE TABLE INBUILTFUNCTIONS(NAME TEXT NOT NULL, SYNTAX TEXT, DESCRIPTION TEXT, LANGUAGE TEXT NOT NULL);
 CREATE TABLE HTMLTAGS(TAG TEXT PRIMARY KEY);
 
--- Snippets keep their quotes as backticks, as the Snippet dialog stores them.
 INSERT INTO TEMPLATES VALUES('hello', '<?php
-echo `Hello, world`;
+echo ''Hello, world'';
 ?>', 'ANY');
 
 INSERT INTO INBUILTFUNCTIONS VALUES('strlen', 'int strlen(string $string)', 'Returns the length of the given string.', 'PHP');

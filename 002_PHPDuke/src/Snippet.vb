@@ -9,20 +9,19 @@ Public Class Snippet
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Try
 
-            If formodify = True Then
+            If txtName.Text.Trim = "" Then
+                MsgBox("Specify a snippet name", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
 
-                If txtName.Text.Trim = "" Then
-                    MsgBox("Specify a snippet name", MsgBoxStyle.Exclamation)
-                    Exit Sub
-                End If
+            If formodify = True Then
 
                 ' Matching on OLDNAME lets a rename update the existing row instead of adding one.
                 SQCMD.CommandText = "UPDATE TEMPLATES SET VALUE='{0}',NAME='{1}' WHERE NAME='{2}' AND   LANGUAGE='ANY'"
                 ConnectionOpen()
 
-                ' Quotes in the name are doubled for SQL, but quotes in the body become backticks
-                ' that New(name) turns back, so both must change together.
-                SQCMD.CommandText = String.Format(SQCMD.CommandText, sciSnippet.Text.Trim().Replace("'", "`"), txtName.Text.Replace("'", "''"), OLDNAME.Replace("'", "''"))
+                ' Quotes in the name and the body are doubled for SQL.
+                SQCMD.CommandText = String.Format(SQCMD.CommandText, sciSnippet.Text.Trim().Replace("'", "''"), txtName.Text.Replace("'", "''"), OLDNAME.Replace("'", "''"))
                 SQCMD.Connection = SQCN
                 SQCMD.ExecuteNonQuery()
                 SQCN.Close()
@@ -31,7 +30,7 @@ Public Class Snippet
                 ConnectionOpen()
                 SQCMD.CommandText = "INSERT INTO TEMPLATES(NAME,VALUE,LANGUAGE) VALUES('{0}','{1}','{2}')"
 
-                SQCMD.CommandText = String.Format(SQCMD.CommandText, txtName.Text.Trim.Replace("'", "''"), sciSnippet.Text.Trim().Replace("'", "`"), "ANY")
+                SQCMD.CommandText = String.Format(SQCMD.CommandText, txtName.Text.Trim.Replace("'", "''"), sciSnippet.Text.Trim().Replace("'", "''"), "ANY")
                 SQCMD.Connection = SQCN
                 SQCMD.ExecuteNonQuery()
                 SQCN.Close()
@@ -43,6 +42,7 @@ Public Class Snippet
             Me.Close()
         Catch ex As Exception
             ' On failure the dialog stays open with no DialogResult set.
+            SQCN.Close()
             DE(ex)
         End Try
     End Sub
@@ -77,7 +77,7 @@ Public Class Snippet
             SQCMD.CommandText = String.Format(SQCMD.CommandText, name.Replace("'", "''"))
             Dim DR As SQLiteDataReader = SQCMD.ExecuteReader()
             If DR.Read Then
-                sciSnippet.Text = DR.Item(0).ToString.Replace("`", "'")
+                sciSnippet.Text = DR.Item(0).ToString
             End If
             DR.Close()
             DR.Dispose()

@@ -120,13 +120,26 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub Exit_WithAModifiedTab_CancelKeepsTheWindowOpen()
+    Public Sub Exit_WithAModifiedTab_CancelInTheListOrTheSaveDialogKeepsTheWindowOpen()
         UI.Run(Sub()
                    Dim frm As MainFrm = UI.Main()
                    frm.PHPToolStripMenuItem2.PerformClick()
                    UI.Editor.InsertText("unsaved")
                    Dim dialog As Form = UI.Answer(Sub(d) UI.Click(d, "Cancel"), Sub() frm.ExitToolStripMenuItem.PerformClick())
                    Assert.IsType(Of MultiSaver)(dialog)
+                   Assert.True(frm.Visible)
+                   Assert.Equal(1, frm.tabCRight.TabCount)
+
+                   Dim saveDialog As Form = Nothing
+                   UI.Answer(Sub(d)
+                                 CType(d, MultiSaver).lstSavefiles.SelectedIndex = 0
+                                 UI.AnswerNext(Sub(s)
+                                                   saveDialog = s
+                                                   UI.Click(s, "Cancel")
+                                               End Sub)
+                                 UI.Click(d, "Yes")
+                             End Sub, Sub() frm.ExitToolStripMenuItem.PerformClick())
+                   Assert.NotNull(saveDialog)
                    Assert.True(frm.Visible)
                    Assert.Equal(1, frm.tabCRight.TabCount)
                End Sub)

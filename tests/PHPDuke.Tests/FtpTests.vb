@@ -137,6 +137,8 @@ Public Class FtpTests
                        UI.WaitFor(Function() comFun.FuncList.Count > 0)
                        second.FtpLister1.cboAccounts.SelectedItem = "local"
                        second.FtpLister1.butConnect.PerformClick()
+                       ' An unchanged tab closes without a question, and the log is still written.
+                       second.PHPToolStripMenuItem2.PerformClick()
                        second.ExitToolStripMenuItem.PerformClick()
                        Assert.True(second.IsDisposed)
                        Assert.Contains("ftp://127.0.0.1:" & server.Port & "/", File.ReadAllText(comFun.LOGFILE_PATH))

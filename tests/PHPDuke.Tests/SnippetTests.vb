@@ -19,7 +19,7 @@ Public Class SnippetTests
                    UI.Answer(Sub(d)
                                  Dim snp As Snippet = CType(d, Snippet)
                                  snp.txtName.Text = "greet"
-                                 snp.sciSnippet.Text = "echo 'hi';"
+                                 snp.sciSnippet.Text = "echo 'hi', `date`;"
                                  UI.Click(d, "OK")
                              End Sub, Sub() frm.AddNewToolStripMenuItem.PerformClick())
                    Assert.Contains("greet", Snippets)
@@ -33,7 +33,7 @@ Public Class SnippetTests
                                  snp.sciSnippet.Text = "echo 'hello';"
                                  UI.Click(d, "OK")
                              End Sub, Sub() frm.EditSnippetToolStripMenuItem.PerformClick())
-                   Assert.Equal("echo 'hi';", shown)
+                   Assert.Equal("echo 'hi', `date`;", shown)
                    Assert.Contains("greet2", Snippets)
                    Assert.DoesNotContain("greet", Snippets)
 
@@ -82,6 +82,17 @@ Public Class SnippetTests
                    frm.HtmlToolbar1.butItalic.PerformClick()
                    Assert.Equal("<I></I>say <B>word</B> now", editor.Text)
                    Assert.Equal(3, editor.CurrentPos)
+
+                   ' Each pair closes what it opens, and an empty element takes one marker.
+                   Dim inserted = Function(button As Button) As String
+                                      editor.Text = ""
+                                      button.PerformClick()
+                                      Return editor.Text.Replace(vbCr, "")
+                                  End Function
+                   Assert.Equal("<UL>" & vbLf & "<LI>" & vbLf & vbLf & "</LI>" & vbLf & "</UL>", inserted(frm.HtmlToolbar1.butUL))
+                   Assert.Equal("<OL>" & vbLf & "<LI>" & vbLf & vbLf & "</LI>" & vbLf & "</OL>", inserted(frm.HtmlToolbar1.butOL))
+                   Assert.Equal("<BUTTON></BUTTON>", inserted(frm.HtmlToolbar1.butButton))
+                   Assert.Equal("<FRAME NAME="""" SRC="""" />", inserted(frm.HtmlToolbar1.butFrame))
                End Sub)
     End Sub
 

@@ -129,6 +129,25 @@ Friend Module UI
     End Function
 
     ''' <summary>
+    ''' Hands the first form that opens from now on, once the current handler has returned, to
+    ''' answer, which must close it when it is modal.
+    ''' </summary>
+    Friend Sub AnswerNext(ByVal answerer As Action(Of Form))
+        Dim before As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim timer As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms
+                                       If f.Visible AndAlso Not before.Contains(f) Then
+                                           timer.Dispose()
+                                           answerer(f)
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>
     ''' Clicks the button of a form whose text, without its access key, is text.
     ''' </summary>
     Friend Sub Click(ByVal parent As Control, ByVal text As String)
