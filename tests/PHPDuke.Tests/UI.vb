@@ -101,20 +101,11 @@ Friend Module UI
     ''' when it is modal. Returns that form, or Nothing when none opened.
     ''' </summary>
     Friend Function Answer(ByVal answerer As Action(Of Form), ByVal body As Action) As Form
-        Dim before As New List(Of Form)(Application.OpenForms.Cast(Of Form))
         Dim opened As Form = Nothing
-        Dim timer As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms
-                                       If opened Is Nothing AndAlso f.Visible AndAlso Not before.Contains(f) Then
-                                           opened = f
-                                           timer.Stop()
-                                           answerer(f)
-                                           Exit For
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
+        Dim timer As Windows.Forms.Timer = AnswerNext(Sub(f)
+                                                          opened = f
+                                                          answerer(f)
+                                                      End Sub)
         body()
         If opened Is Nothing Then
             Dim limit As Date = Now.AddSeconds(2)
@@ -123,16 +114,15 @@ Friend Module UI
                 Thread.Sleep(20)
             Loop
         End If
-        timer.Stop()
         timer.Dispose()
         Return opened
     End Function
 
     ''' <summary>
     ''' Hands the first form that opens from now on, once the current handler has returned, to
-    ''' answer, which must close it when it is modal.
+    ''' answer, which must close it when it is modal. Returns the timer that watches for it.
     ''' </summary>
-    Friend Sub AnswerNext(ByVal answerer As Action(Of Form))
+    Friend Function AnswerNext(ByVal answerer As Action(Of Form)) As Windows.Forms.Timer
         Dim before As New List(Of Form)(Application.OpenForms.Cast(Of Form))
         Dim timer As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
@@ -145,7 +135,8 @@ Friend Module UI
                                    Next
                                End Sub
         timer.Start()
-    End Sub
+        Return timer
+    End Function
 
     ''' <summary>
     ''' Clicks the button of a form whose text, without its access key, is text.
