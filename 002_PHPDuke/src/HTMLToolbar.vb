@@ -33,8 +33,7 @@ Friend Class HTMLToolbar
         Try
             lstCustomTags.Items.Clear()
             ConnectionOpen()
-            Dim query As String = "SELECT TAG FROM HTMLTAGS ORDER BY TAG"
-            SQCMD.CommandText = query
+            SQCMD.CommandText = "SELECT TAG FROM HTMLTAGS ORDER BY TAG"
             SQCMD.Connection = SQCN
             Dim dr As SQLiteDataReader = SQCMD.ExecuteReader
             While dr.Read
@@ -50,7 +49,7 @@ Friend Class HTMLToolbar
 
     Private Sub lstCustomTags_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstCustomTags.DoubleClick
         If lstCustomTags.SelectedItem Is Nothing Then Exit Sub
-        ' Saved snippets use the same "LBR" convention as the button tags.
+        ' Custom tags use the same "LBR" convention as the button tags.
         RaiseEvent HTMLTagsSent(lstCustomTags.SelectedItem.ToString.Replace("LBR", vbCrLf))
     End Sub
 

@@ -54,7 +54,7 @@ Partial Friend Class MainFrm
     ''' </summary>
     Public Sub ReadTemplates()
         lstSnippets.Items.Clear()
-        ' The shared command is used here before Form2_Load starts the worker, so the two reads do
+        ' The shared command is used here before MainFrm_Load starts the worker, so the two reads do
         ' not overlap.
         comFun.ConnectionOpen()
         ' Only snippets marked LANGUAGE='ANY' are listed, sorted by name.
@@ -73,13 +73,11 @@ Partial Friend Class MainFrm
     ''' </summary>
     Private Sub ReadBuiltInFuncs()
         Try
-            Dim Loc As String
             Dim SQR As SQLiteDataReader
             ' Uses a new command object rather than reusing the one ReadTemplates configured.
             comFun.SQCMD = New SQLiteCommand()
             comFun.ConnectionOpen()
-            Loc = "SELECT NAME,SYNTAX,DESCRIPTION FROM INBUILTFUNCTIONS WHERE LANGUAGE IN ('PHP','HTML') ORDER BY NAME"
-            comFun.SQCMD.CommandText = Loc
+            comFun.SQCMD.CommandText = "SELECT NAME,SYNTAX,DESCRIPTION FROM INBUILTFUNCTIONS WHERE LANGUAGE IN ('PHP','HTML') ORDER BY NAME"
             comFun.SQCMD.Connection = comFun.SQCN
             SQR = comFun.SQCMD.ExecuteReader
             Do While SQR.Read
@@ -106,7 +104,7 @@ Partial Friend Class MainFrm
     ''' <summary>
     ''' Checks for unsaved files before closing the form
     ''' </summary>
-    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub MainFrm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Asks about every modified tab before closing; a Cancel in the dialog keeps the form
         ' open.
         Try
@@ -347,7 +345,7 @@ Partial Friend Class MainFrm
 #End Region
 
 #Region "Form Load"
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub MainFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             HtmlToolbar1.LoadTags()
             ' ReadTemplates must finish before bw starts, because both use comFun.SQCMD and
@@ -369,7 +367,7 @@ Partial Friend Class MainFrm
 #End Region
 
 #Region "BG worker"
-    Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bw.DoWork
+    Private Sub bw_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bw.DoWork
         ReadBuiltInFuncs()
     End Sub
 #End Region

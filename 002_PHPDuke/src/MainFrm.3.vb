@@ -1,7 +1,6 @@
 Option Explicit On
 Imports ScintillaNet
-Imports SQLite.NET
-Imports PHPDuke.PHP
+Imports Finisar.SQLite
 Partial Class MainFrm
     Inherits System.Windows.Forms.Form
 
@@ -67,7 +66,7 @@ Partial Class MainFrm
         Dim iPos As Integer = tag.IndexOf("|"), sTemp As String
         Dim sTag() As String = tag.Split("|"c)
         ' The editor is taken to be the first control on the selected tab.
-        sTemp = (CType(tabCRight.SelectedTab.Controls.Item(0), sciHighlighter).Selection.Text)
+        sTemp = CType(tabCRight.SelectedTab.Controls.Item(0), sciHighlighter).Selection.Text
 
         If iPos > 0 Then
             If sTemp = "" Then
