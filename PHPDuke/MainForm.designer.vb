@@ -766,7 +766,7 @@ Partial Class MainForm
         'ctxTree
         '
         Me.ctxTree.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenProjectFolderToolStripMenuItem, Me.ReloadToolStripMenuItem, Me.NewPHPFileToolstripMenuitem, Me.NewHTMLFileToostripMenuitem, Me.NewCSSFileToostripMenuitem, Me.OpenThisFileToostripMenuitem})
-        Me.ctxTree.Name = "ctxMain"
+        Me.ctxTree.Name = "ctxTree"
         Me.ctxTree.Size = New System.Drawing.Size(169, 136)
         '
         'OpenProjectFolderToolStripMenuItem

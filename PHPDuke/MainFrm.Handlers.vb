@@ -15,9 +15,9 @@ Partial Friend Class MainFrm
 
             ' Every tab page is expected to hold its editor as its first control. Print preview
             ' and the Edit menu rely on the same rule.
-            Dim closing As sciHighlighter = tb.Controls(0)
+            Dim editor As sciHighlighter = tb.Controls(0)
 
-            If closing.Modified Then
+            If editor.Modified Then
                 ' The first modified tab reuses slot 0, and each later one adds a slot. For
                 ' example, three modified tabs give an upper bound of 2.
                 If Not saved(0) = "" Then ReDim Preserve saved(saved.GetUpperBound(0) + 1)
@@ -172,8 +172,8 @@ Partial Friend Class MainFrm
             Exit Sub
         End If
 
-        Dim Mse As sciHighlighter = CType(tabCRight.SelectedTab.Controls(0), sciHighlighter)
-        If Mse.Selection.Length = 0 Then
+        Dim editor As sciHighlighter = CType(tabCRight.SelectedTab.Controls(0), sciHighlighter)
+        If editor.Selection.Length = 0 Then
             CutToolStripMenuItem.Enabled = False
             CopyToolStripMenuItem.Enabled = False
             SelectallToolStripMenuItem.Enabled = True
@@ -195,12 +195,12 @@ Partial Friend Class MainFrm
         End If
 
 
-        If Mse.UndoRedo.CanRedo Then
+        If editor.UndoRedo.CanRedo Then
             RedoToolStripMenuItem.Enabled = True
         Else
             RedoToolStripMenuItem.Enabled = False
         End If
-        If Mse.UndoRedo.CanUndo Then
+        If editor.UndoRedo.CanUndo Then
             UndoToolStripMenuItem.Enabled = True
         Else
             UndoToolStripMenuItem.Enabled = False
@@ -214,18 +214,18 @@ Partial Friend Class MainFrm
             Try
                 If tabCRight.SelectedTab Is Nothing Then Exit Sub
 
-                Dim filetosave As String = tabCRight.SelectedTab.Tag
+                Dim filetorun As String = tabCRight.SelectedTab.Tag
 
                 ' An empty Tag means the file has never been saved, so there is no file name to
                 ' request from the server.
-                If String.IsNullOrEmpty(filetosave) Then
+                If String.IsNullOrEmpty(filetorun) Then
                     MsgBox("This file is not saved. Save it to the server path", MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
                 S(Messages.Starting_browser)
                 ' Only the file name is kept, so subfolders are dropped. A local path ending in
                 ' css\a.php opens REMOTE_SERVER followed by "/a.php".
-                filetosave = Path.GetFileName(filetosave)
+                filetorun = Path.GetFileName(filetorun)
 
                 ' Checking the browser button raises its CheckedChanged handler, which swaps the
                 ' browser panel in.
@@ -235,7 +235,7 @@ Partial Friend Class MainFrm
 
                 S(Messages.Starting_browser)
 
-                weboutput.Navigate(My.Settings.REMOTE_SERVER & "/" & filetosave)
+                weboutput.Navigate(My.Settings.REMOTE_SERVER & "/" & filetorun)
 
                 S(Messages.Ready)
                 Exit Sub
